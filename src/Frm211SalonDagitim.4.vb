@@ -252,7 +252,7 @@ bul:
         Dim bf As BaseFont
         ' Arial is embedded with IDENTITY_H so the Turkish letters in names and headers are drawn
         ' correctly.
-        bf = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        bf = BaseFont.CreateFont(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
 
         Dim font2 As Font
         ' Style 1 is bold.
@@ -262,7 +262,7 @@ bul:
         font3 = New Font(bf, pds, 1)
 
         Dim font4 As Font
-        font4 = New Font(bf, pds, Font.NORMAL)
+        font4 = New Font(bf, pds, iTextSharp.text.Font.NORMAL)
 
         Dim cell As PdfPCell
         Dim página1 As String

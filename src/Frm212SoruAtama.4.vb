@@ -267,7 +267,7 @@ h1:
 
         ' Identity-H encoding with an embedded font is needed to render Turkish letters such as Ş
         ' and İ in the grid text.
-        Dim baseFontNormal As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim baseFontNormal As BaseFont = BaseFont.CreateFont(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "tahoma.ttf"), BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim font18Normal As Font = New Font(baseFontNormal, 18, iTextSharp.text.Font.BOLD)
         Dim font8Bold As Font = New Font(baseFontNormal, 8, iTextSharp.text.Font.BOLD)
         Dim font7Bold As Font = New Font(baseFontNormal, 7, iTextSharp.text.Font.BOLD)

@@ -514,7 +514,7 @@ DosyaYokDene:
         Dim DualBase As iTextSharp.text.pdf.BaseFont
         ' IDENTITY_H with embedding lets Turkish letters render. CreateFont throws if the font
         ' file is not at this path.
-        DualBase = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", iTextSharp.text.pdf.BaseFont.IDENTITY_H, iTextSharp.text.pdf.BaseFont.EMBEDDED)
+        DualBase = iTextSharp.text.pdf.BaseFont.CreateFont(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "tahoma.ttf"), iTextSharp.text.pdf.BaseFont.IDENTITY_H, iTextSharp.text.pdf.BaseFont.EMBEDDED)
         '' Font tanımlamalarını yapalım.
         Dim BaslikYazi As New iTextSharp.text.Font(DualBase, 18, iTextSharp.text.Font.BOLD)
         Dim YaziTipi As New iTextSharp.text.Font(DualBase, 8, iTextSharp.text.Font.BOLD)

@@ -30,7 +30,7 @@ Partial Public Class Frm214NakilGelen
         Pdftable.LockedWidth = True
         ' Arial is embedded with IDENTITY_H so that Turkish letters such as Ğ, İ and Ş appear. The
         ' font file must exist at this fixed path, or the error handler runs.
-        Dim yaziFont As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\arial.ttf", iTextSharp.text.pdf.BaseFont.IDENTITY_H, iTextSharp.text.pdf.BaseFont.EMBEDDED)
+        Dim yaziFont As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), iTextSharp.text.pdf.BaseFont.IDENTITY_H, iTextSharp.text.pdf.BaseFont.EMBEDDED)
         Dim font1 As iTextSharp.text.Font = New iTextSharp.text.Font(yaziFont, 14, iTextSharp.text.Font.BOLD)
         Dim font2 As iTextSharp.text.Font = New iTextSharp.text.Font(yaziFont, 9, iTextSharp.text.Font.BOLD)
         Dim font3 As iTextSharp.text.Font = New iTextSharp.text.Font(yaziFont, 8, iTextSharp.text.Font.NORMAL)

@@ -55,7 +55,7 @@ Partial Public Class Frm214NakilGelen
             pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(PDFyol, FileMode.OpenOrCreate))
             ' Identity-H with embedding lets the Turkish letters in the labels, such as Ğ and İ,
             ' render. Style 1 is bold and 0 is normal.
-            arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+            arial = BaseFont.CreateFont(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
             font0 = New Font(arial, 18, 1)
             font1 = New Font(arial, 8, 1)
             font2 = New Font(arial, 7, 1)

@@ -64,4 +64,6 @@ Partial Class Rpr107OturmaDüzenleri
     Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private Sub InitializeComponent()
+    End Sub
 End Class

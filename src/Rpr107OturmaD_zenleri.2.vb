@@ -262,7 +262,7 @@ TekrarYaz:
 
         ' Identity-H encoding with the font embedded lets Turkish letters such as İ, Ş and Ğ
         ' print. The font is read from this fixed Windows path.
-        arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, True)
+        arial = BaseFont.CreateFont(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, True)
 
         ' All four fonts use the same Fsize, and their names say nothing about size. Font16 is
         ' normal, Font8b bold, Font7b italic and Font8 bold-italic.

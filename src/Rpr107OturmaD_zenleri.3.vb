@@ -37,7 +37,7 @@ LblYeniDenme:
 
         ' Identity-H encoding with the font embedded lets Turkish letters in lesson names render
         ' in the PDF.
-        arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        arial = BaseFont.CreateFont(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Font16 = New iTextSharp.text.Font(arial, Fsize, iTextSharp.text.Font.NORMAL)
         Font8b = New iTextSharp.text.Font(arial, Fsize, iTextSharp.text.Font.BOLD)
         Font7b = New iTextSharp.text.Font(arial, Fsize, iTextSharp.text.Font.ITALIC)

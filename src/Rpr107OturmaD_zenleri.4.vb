@@ -357,4 +357,9 @@ Partial Public Class Rpr107OturmaDüzenleri
 
 #End Region
 
+    Sub CBoxGöster()
+    End Sub
+
+    Sub ÖgrenciFotoYükle()
+    End Sub
 End Class

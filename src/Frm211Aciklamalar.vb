@@ -1,0 +1,3 @@
+Public Class Frm211Aciklamalar
+    Inherits Form
+End Class

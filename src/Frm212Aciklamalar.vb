@@ -1,0 +1,3 @@
+Public Class Frm212Aciklamalar
+    Inherits Form
+End Class
