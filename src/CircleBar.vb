@@ -1,5 +1,3 @@
-Imports System.Drawing.Drawing2D
-
 ' A ring-shaped progress bar: draws Value of Maximum as an arc over the ring.
 Public Class CircleBar
     Inherits Control
@@ -19,7 +17,7 @@ Public Class CircleBar
 
     Public Property BarColor1 As Color = Color.Orange
     Public Property BarColor2 As Color = Color.Orange
-    Public Property GradientMode As LinearGradientMode = LinearGradientMode.ForwardDiagonal
+    Public Property GradientMode As Drawing2D.LinearGradientMode = Drawing2D.LinearGradientMode.ForwardDiagonal
     Public Property BarWidth As Single = 14.0!
     Public Property LineColor As Color = Color.Silver
     Public Property LineWidth As Integer = 1
@@ -75,14 +73,14 @@ Public Class CircleBar
         Dim çap As Single = Math.Min(Width, Height) - kenar - 1 - ShadowOffset
         If çap <= 0 Then Return
         Dim halka As New RectangleF(kenar / 2, kenar / 2, çap, çap)
-        e.Graphics.SmoothingMode = SmoothingMode.AntiAlias
+        e.Graphics.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
         Using kalem As New Pen(LineColor, LineWidth)
             e.Graphics.DrawEllipse(kalem, halka)
         End Using
         ' A Maximum of 0 draws an empty ring, a Value above Maximum a full one.
         Dim oran As Double = If(mMaximum <= 0, 0, Math.Min(1.0, Math.Max(0.0, mValue / mMaximum)))
         If oran <= 0 Then Return
-        Using fırça As New LinearGradientBrush(halka, BarColor1, BarColor2, GradientMode), kalem As New Pen(fırça, BarWidth)
+        Using fırça As New Drawing2D.LinearGradientBrush(halka, BarColor1, BarColor2, GradientMode), kalem As New Pen(fırça, BarWidth)
             e.Graphics.DrawArc(kalem, halka, -90, CSng(360 * oran))
         End Using
     End Sub

@@ -1,5 +1,3 @@
-Imports System.Globalization
-
 ' What the screens share: the two databases, the chosen exam, the institution's details and the helpers.
 Module Genel
     Public conn As ADODB.Connection
@@ -60,7 +58,7 @@ Module Genel
     ' Turkish upper case, so that "Kız", "kız" and "KIZ" compare equal.
     Function TurkceYap(metin As String) As String
         If metin Is Nothing Then Return ""
-        Return metin.ToUpper(New CultureInfo("tr-TR"))
+        Return metin.ToUpper(New Globalization.CultureInfo("tr-TR"))
     End Function
 
     ' The level of a class: "9-A" gives "9", "10/B" gives "10".
