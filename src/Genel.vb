@@ -96,8 +96,9 @@ Module Genel
         MsgBox("Hata No: " & no & vbCrLf & açıklama, MsgBoxStyle.Critical, "HATA")
     End Sub
 
-    ' Opens the PDF with the system's viewer.
+    ' Opens the PDF with the system's viewer: Mono's shell start of a document never reaches
+    ' xdg-open, so xdg-open is started by name, with the path's backslashes made slashes.
     Sub PdfRaporGöster(yol As String)
-        Process.Start(yol)
+        Process.Start("xdg-open", """" & yol.Replace("\", "/") & """")
     End Sub
 End Module

@@ -321,8 +321,8 @@ Hatava:
                 row = New String() {DeğerS.ToString}
                 DRW.Rows.Add(row)
                 DRW.Rows(DeğerS - 1).Cells(1).Value = rs.Fields("dersadı").Value & ""
-                DRW.Rows(DeğerS - 1).Cells(2).Value = knt
                 knt = knt + 1
+                DRW.Rows(DeğerS - 1).Cells(2).Value = knt
                 DeğerS = DeğerS + 1
             End If
             rs.MoveNext()
@@ -446,6 +446,8 @@ L1:
             If Convert.ToBoolean(DRW.Rows(e.RowIndex).Cells(e.ColumnIndex).EditedFormattedValue) Then
             End If
             SeçimKontrol()
+        Else
+            SalonSeç()
         End If
         DRW = Nothing
 

@@ -358,8 +358,259 @@ Partial Public Class Rpr107OturmaDüzenleri
 #End Region
 
     Sub CBoxGöster()
+        With Me.SalonList
+            ' Positioning needs the columns to exist, so it does nothing before they are created.
+            If .ColumnCount <= 0 Then Exit Sub
+            Dim ptLoc As New Point
+            Dim sizIt As New Size
+            ' Lays the select-all checkbox over the header of column 1, inside the header cell.
+            ptLoc = .GetColumnDisplayRectangle(1, False).Location
+            ptLoc.X += .Location.X
+            ptLoc.Y += .Location.Y + 2
+            sizIt.Height = .Columns(1).HeaderCell.Size.Height - 4
+            sizIt.Width = .Columns(1).Width
+            Me.CboxTümüSalon.Location = ptLoc
+            Me.CboxTümüSalon.Size = sizIt
+        End With
     End Sub
 
+    ''' <summary>
+    ''' Puts each seated student's photo file (Ögrenciler.resimyolu, found by class and number) into
+    ''' the hidden cell 6 of ÖgrenciList, for the plan with photos.
+    ''' </summary>
     Sub ÖgrenciFotoYükle()
+        Dim cmd As ADODB.Command
+        With ÖgrenciList
+            For Sıra As Integer = 0 To .Rows.Count - 1
+                If .Rows(Sıra).Cells(2).Value & "" = "" Then Continue For
+                cmd = New ADODB.Command
+                cmd.ActiveConnection = conn
+                cmd.CommandText = "select * from Ögrenciler where sınıf=? and okulno=?"
+                cmd.Parameters.Append(cmd.CreateParameter("sınıf", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, .Rows(Sıra).Cells(3).Value & ""))
+                cmd.Parameters.Append(cmd.CreateParameter("okulno", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, .Rows(Sıra).Cells(2).Value & ""))
+                rs = cmd.Execute()
+                If Not rs.EOF Then .Rows(Sıra).Cells(6).Value = rs.Fields("resimyolu").Value & ""
+                rs.Close()
+                rs = Nothing
+            Next
+        End With
+    End Sub
+
+    Private Sub Rpr107OturmaDüzenleri_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Me.Icon = AnaFrm2.Icon
+        Dim frmWidth As Integer = Screen.PrimaryScreen.Bounds.Width
+        Dim frmHeight As Integer = Screen.PrimaryScreen.Bounds.Height
+        Me.Size = New System.Drawing.Size(frmWidth - frmWidth / 8, frmHeight - frmHeight / 8)
+        Me.Location = New Point(frmWidth / 16, frmHeight / 16)
+        GroupBox1.Width = Me.Width * 2 / 7
+        KurumBilgileriYükleme()
+        BaglanSinav(SinavDosyaYolu)
+
+        rs = New ADODB.Recordset
+        rs.Open("select * from PRGTarihler", ConnA, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Do While Not rs.EOF
+            GrdTarih.Rows.Add(GrdTarih.Rows.Count + 1, rs.Fields("kod").Value & "", rs.Fields("tarih").Value & "", rs.Fields("gün").Value & "", rs.Fields("saat").Value & "")
+            rs.MoveNext()
+        Loop
+        rs.Close()
+        rs = New ADODB.Recordset
+        rs.Open("select * from Salonlar", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Do While Not rs.EOF
+            SalonList.Rows.Add(SalonList.Rows.Count + 1, False, rs.Fields("salonadı").Value & "", rs.Fields("bina").Value & "-" & rs.Fields("kat").Value, Val(rs.Fields("kapasite").Value & ""), "", "")
+            rs.MoveNext()
+        Loop
+        rs.Close()
+        rs = Nothing
+
+        ComboPaketSayfa.SelectedIndex = 0
+        ComboPaketYazıtipi.SelectedIndex = 0
+        ComboPaketYazıBoyutu.SelectedIndex = 0
+        Comboüstboşluk.SelectedIndex = 0
+        RBtnDikey.Checked = True
+        RBtnNormal.Checked = True
+        SeçimKontrol()
+        If GrdTarih.Rows.Count > 0 Then
+            RowindexTrh = 0
+            GrdTarih.Rows(RowindexTrh).Selected = True
+            TarihSeç()
+        End If
+    End Sub
+
+    Private Sub Rpr107OturmaDüzenleri_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+        GroupBox1.Width = Me.Width * 2 / 7
+        GroupBox7.Width = Me.Width * 2 / 7
+    End Sub
+
+    Private Sub Rpr107OturmaDüzenleri_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        BaglanKapatSinav()
+    End Sub
+
+    Private Sub GrdTarih_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles GrdTarih.CellContentClick
+    End Sub
+
+    Private Sub BtnKapat_Click(sender As Object, e As EventArgs) Handles BtnKapat.Click
+        Me.Close()
+    End Sub
+
+    Private Sub BtnYazOturma_Click(sender As Object, e As EventArgs) Handles BtnYazOturma.Click
+        If DemoBoolean Then
+            MsgBox("Demo kullanımda raporları kullanamazsınız.", MsgBoxStyle.Critical, "UYARI")
+            Exit Sub
+        End If
+        PdfSalonRaporu("oturmaduzeni_", True)
+    End Sub
+
+    Private Sub BtnYazimza_Click(sender As Object, e As EventArgs) Handles BtnYazimza.Click
+        If DemoBoolean Then
+            MsgBox("Demo kullanımda raporları kullanamazsınız.", MsgBoxStyle.Critical, "UYARI")
+            Exit Sub
+        End If
+        PdfSalonRaporu("imzasirkusu_", False)
+    End Sub
+
+    ''' <summary>
+    ''' One PDF with a page for each ticked hall: the seating plan (Oturma) or the signature list.
+    ''' </summary>
+    Sub PdfSalonRaporu(Dosya As String, Oturma As Boolean)
+        KurumBilgileriYükleme()
+        PdfDosya = Dosya & SınavKodu
+        Dim TekrarArtır As Integer = 0
+
+' As in PdfPaket: a file that cannot be deleted (open in a viewer) moves on to the next name.
+TekrarYaz:
+        dosyakayityolu = Application.StartupPath & "\" & PdfDosya & TekrarArtır & ".pdf"
+        Try
+            If IO.File.Exists(dosyakayityolu) Then IO.File.Delete(dosyakayityolu)
+        Catch ex As Exception
+            TekrarArtır = TekrarArtır + 1
+            GoTo TekrarYaz
+        End Try
+
+        If Oturma And RBtnYatay.Checked Then
+            pdfDoc = New Document(PageSize.A4.Rotate(), 10, 10, Val(Comboüstboşluk.Text), 10)
+        ElseIf Oturma Then
+            pdfDoc = New Document(PageSize.A4, 10, 10, Val(Comboüstboşluk.Text), 10)
+        Else
+            pdfDoc = New Document(PageSize.A4, 10, 10, 10, 10)
+        End If
+        pdfyazar = PdfWriter.GetInstance(pdfDoc, New IO.FileStream(dosyakayityolu, IO.FileMode.OpenOrCreate))
+
+        arial = BaseFont.CreateFont(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Font16 = New iTextSharp.text.Font(arial, 16, iTextSharp.text.Font.NORMAL)
+        Font14b = New iTextSharp.text.Font(arial, 14, iTextSharp.text.Font.BOLD)
+        Font8b = New iTextSharp.text.Font(arial, 8, iTextSharp.text.Font.BOLD)
+        Font7b = New iTextSharp.text.Font(arial, 7, iTextSharp.text.Font.BOLD)
+        Font8 = New iTextSharp.text.Font(arial, 8, iTextSharp.text.Font.NORMAL)
+        Font7 = New iTextSharp.text.Font(arial, 7, iTextSharp.text.Font.NORMAL)
+        font5 = New iTextSharp.text.Font(arial, 5, iTextSharp.text.Font.NORMAL)
+        pdfDoc.Open()
+
+        CircleBar0.Maximum = SalonList.Rows.Count - 1
+        For SayaçSalon As Integer = 0 To SalonList.Rows.Count - 1
+            If SalonList.Rows(SayaçSalon).Cells(1).Value = True Then
+                RowindexSLN = SayaçSalon
+                SalonList.Rows(SayaçSalon).Selected = True
+                GrvÖgr = SalonList.Rows(SayaçSalon).Cells(6).Value & ""
+                CircleBar0.Value = SayaçSalon
+                LBLbar0.Text = SalonList.Rows(SayaçSalon).Cells(2).Value & ""
+                Application.DoEvents()
+                SalonSeç()
+                pdfDoc.NewPage()
+                If Oturma Then PdfOturmaSayfası() Else PdfİmzaSayfası()
+            End If
+        Next
+
+        pdfDoc.Close()
+        PdfRaporGöster(dosyakayityolu)
+    End Sub
+
+    ''' <summary>
+    ''' The hall's header, its plan (kürsü in front, GrupSayısı groups side by side, seats numbered
+    ''' group after group from front to back), its courses and, when ticked, the attendance list.
+    ''' Landscape puts the plan on the right of the two lists.
+    ''' </summary>
+    Sub PdfOturmaSayfası()
+        PDFVerileriSıfırla()
+        PDFOturmaDüzeniAl()
+        PdfBaşlık()
+        If GrupSayısı > 0 And SıradakiÖgr > 0 Then
+            Dim Plan As New PdfPTable(GrupSayısı)
+            Plan.WidthPercentage = 100
+            Plan.SpacingBefore = 5
+            Dim cell As New PdfPCell(New Phrase(Trim("KÜRSÜ " & Kürsü), Font8b))
+            cell.Colspan = GrupSayısı
+            cell.HorizontalAlignment = 1
+            cell.MinimumHeight = 20
+            cell.BackgroundColor = New BaseColor(System.Drawing.Color.LightGray)
+            Plan.AddCell(cell)
+            For Each SıraSayısı As Integer In New Integer() {SıraSayısı1, SıraSayısı2, SıraSayısı3, SıraSayısı4, SıraSayısı5, SıraSayısı6}.Take(GrupSayısı)
+                Dim Grup As New PdfPTable(SıradakiÖgr)
+                For Yer As Integer = 1 To SıraSayısı * SıradakiÖgr
+                    Grup.AddCell(PdfYerHücresi())
+                    SıraNo += 1
+                Next
+                cell = New PdfPCell(Grup)
+                cell.Border = 0
+                cell.Padding = 5
+                Plan.AddCell(cell)
+            Next
+            If RBtnYatay.Checked Then
+                Plan.TotalWidth = pdfDoc.PageSize.Width - pdfDoc.LeftMargin - pdfDoc.RightMargin - 258
+                Plan.WriteSelectedRows(0, -1, pdfDoc.LeftMargin + 258, pdfyazar.GetVerticalPosition(False) - 5, pdfyazar.DirectContent)
+            Else
+                pdfDoc.Add(Plan)
+            End If
+        End If
+        PdfDersTabloEkle()
+        If CByoklama.Checked Then PdfYoklamaTabloEkle()
+    End Sub
+
+    ''' <summary>
+    ''' The seat SıraNo: its number and, for the student seated there in ÖgrenciList, what
+    ''' CBögrBilgileri0-2 tick and with RBtnFoto the photo.
+    ''' </summary>
+    Function PdfYerHücresi() As PdfPCell
+        Dim cell As New PdfPCell()
+        cell.MinimumHeight = 36
+        cell.AddElement(New Paragraph(SıraNo.ToString, Font8b))
+        For Each Satır As DataGridViewRow In ÖgrenciList.Rows
+            If Satır.Cells(0).Value & "" <> SıraNo.ToString Or Satır.Cells(1).Value & "" = "" Then Continue For
+            If CBögrBilgileri0.Checked Then cell.AddElement(New Paragraph(Satır.Cells(1).Value & "", Font7))
+            If CBögrBilgileri1.Checked Then cell.AddElement(New Paragraph(Satır.Cells(2).Value & "", Font7))
+            If CBögrBilgileri2.Checked Then cell.AddElement(New Paragraph(Satır.Cells(3).Value & "", Font7))
+            If CBoxBEP.Checked And Mid(Satır.Cells(1).Value, 1, 3) = "(*)" Then cell.BackgroundColor = New BaseColor(System.Drawing.Color.LightPink)
+            ÖgrenciFotoYolu = Satır.Cells(6).Value & ""
+            If RBtnFoto.Checked And IO.File.Exists(ÖgrenciFotoYolu) Then
+                Dim Resim As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(ÖgrenciFotoYolu)
+                Resim.ScaleToFit(40, 48)
+                cell.AddElement(Resim)
+            End If
+        Next
+        Return cell
+    End Function
+
+    ''' <summary>
+    ''' The hall's signature list: its header, the list header and a row for each seat that holds a
+    ''' student, with empty signature and note cells.
+    ''' </summary>
+    Sub PdfİmzaSayfası()
+        PdfSirküBaşlık()
+        PdfSirküListeBaşlık()
+        Dim tablo As New PdfPTable(7)
+        tablo.SetWidths(New Integer() {1, 4, 1, 2, 4, 2, 2})
+        tablo.TotalWidth = pdfDoc.PageSize.Width - pdfDoc.LeftMargin - pdfDoc.RightMargin
+        tablo.LockedWidth = True
+        With ÖgrenciList
+            For Sıra As Integer = 0 To .Rows.Count - 1
+                If .Rows(Sıra).Cells(1).Value & "" = "" Then Continue For
+                For Sütun As Integer = 0 To 6
+                    Dim cell As New PdfPCell(New Phrase(If(Sütun < 5, .Rows(Sıra).Cells(Sütun).Value & "", ""), Font8))
+                    cell.MinimumHeight = 20
+                    cell.VerticalAlignment = 5
+                    tablo.AddCell(cell)
+                Next
+            Next
+        End With
+        pdfDoc.Add(tablo)
     End Sub
 End Class
