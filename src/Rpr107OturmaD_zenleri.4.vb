@@ -402,7 +402,6 @@ Partial Public Class Rpr107OturmaDüzenleri
         Dim frmHeight As Integer = Screen.PrimaryScreen.Bounds.Height
         Me.Size = New System.Drawing.Size(frmWidth - frmWidth / 8, frmHeight - frmHeight / 8)
         Me.Location = New Point(frmWidth / 16, frmHeight / 16)
-        GroupBox1.Width = Me.Width * 2 / 7
         KurumBilgileriYükleme()
         BaglanSinav(SinavDosyaYolu)
 

@@ -216,6 +216,7 @@ Public Class Rpr107Testleri
                Denetim(Of RadioButton)(f, "RBtnYatay").Checked = True
                Denetim(Of RadioButton)(f, "RBtnFoto").Checked = True
                Denetim(Of CheckBox)(f, "CBögrBilgileri1").Checked = False
+               Denetim(Of ComboBox)(f, "Comboüstboşluk").Text = "60"
                Assert.IsTrue(Denetim(Of CheckBox)(f, "CByoklama").Checked)
                Rapor(f, "BtnYazOturma")
            End Sub)
@@ -227,6 +228,7 @@ Public Class Rpr107Testleri
         ' The two photos of A101's students, nothing for A102.
         Assert.AreEqual(2, Text.RegularExpressions.Regex.Matches(Çıktı("pdfimages", "-list -f 1 -l 1 " & dosya), " image ").Count)
         Assert.AreEqual(0, Text.RegularExpressions.Regex.Matches(Çıktı("pdfimages", "-list -f 2 -l 2 " & dosya), " image ").Count)
+        Assert.That(Yer(dosya, 1, "OTURMA").Y, [Is].GreaterThan(60))
         ' The plan lies right of the lists; unticked, the school number shows only in the list.
         Assert.That(Yer(dosya, 1, "Ümit").X, [Is].GreaterThan(268))
         Assert.AreEqual(1, Text.RegularExpressions.Regex.Matches(s1, "1003").Count)
