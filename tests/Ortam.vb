@@ -98,6 +98,8 @@ Module Ortam
     ' Every message box's text as it was shown, in order.
     Public Mesajlar As New List(Of String)
     Private Yanıt As DialogResult = DialogResult.OK
+    ' a box stays visible a little while after its answer: it is answered once
+    Private SonYanıtlanan As Form
     Private WithEvents Yanıtlayıcı As New Timer With {.Interval = 100}
 
     ' From now on each message box is answered with the button of this result (or its first button).
@@ -108,13 +110,14 @@ Module Ortam
 
     Private Sub Yanıtlayıcı_Tick(sender As Object, e As EventArgs) Handles Yanıtlayıcı.Tick
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-            If f.GetType().Name <> "MessageBoxForm" OrElse Not f.Visible Then Continue For
+            If f.GetType().Name <> "MessageBoxForm" OrElse Not f.Visible OrElse f Is SonYanıtlanan Then Continue For
             Dim metin = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
             Dim düğmeler = CType(f.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Button()).Where(Function(b) b IsNot Nothing).ToList()
             If düğmeler.Count = 0 Then Continue For
             Mesajlar.Add(f.Text & ": " & metin)
             ' Mono's Yes button has DialogResult None and its No button Cancel: the text names the answer
             Dim düğme = If(düğmeler.FirstOrDefault(Function(b) b.Text = Yanıt.ToString()), If(düğmeler.FirstOrDefault(Function(b) b.DialogResult = Yanıt), düğmeler(0)))
+            SonYanıtlanan = f
             düğme.PerformClick()
         Next
     End Sub

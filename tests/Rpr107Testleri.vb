@@ -238,7 +238,7 @@ Public Class Rpr107Testleri
     Public Sub OturmaDüzeniOlmayanSalonUyarırVeSayfasıYineYazılır()
         Çalıştır(conn, "delete from OturmaDüzenleri where salonadı='A102'")
         Aç(Sub(f) Rapor(f, "BtnYazOturma"))
-        Assert.AreEqual(1, Mesajlar.Count)
+        Assert.AreEqual(1, Mesajlar.Count, String.Join(" || ", Mesajlar))
         StringAssert.StartsWith("UYARI: A102 - OTURMA DÜZENİ OLUŞTURULMAMIŞ", Mesajlar(0))
         Dim dosya = PdfYolu("oturmaduzeni_")
         Assert.AreEqual(2, SayfaSayısı(dosya))
