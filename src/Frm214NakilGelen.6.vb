@@ -379,7 +379,7 @@ Partial Public Class Frm214NakilGelen
         End If
     End Sub
 
-    Private Sub Frm214NakilGelen_Load(sender As Object, e As EventArgs)
+    Private Sub Frm214NakilGelen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = AnaFrm2.Icon
         Dim Genişlik, Yükseklik As Integer
         Genişlik = Screen.PrimaryScreen.Bounds.Width
@@ -449,10 +449,10 @@ hata:
         DersBilgiDoldur()
     End Sub
 
-    Private Sub Frm214NakilGelen_Resize(sender As Object, e As EventArgs)
+    Private Sub Frm214NakilGelen_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
         GroupBox1.Width = Me.Width * 2 / 7
     End Sub
-    Private Sub Frm214NakilGelen_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub Frm214NakilGelen_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         BaglanKapatSinav()
     End Sub
     Private Sub TLögrenciler_ColumnStateChanged(sender As Object, e As DataGridViewColumnStateChangedEventArgs) Handles TLögrenciler.ColumnStateChanged

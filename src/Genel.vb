@@ -96,8 +96,9 @@ Module Genel
         MsgBox("Hata No: " & no & vbCrLf & açıklama, MsgBoxStyle.Critical, "HATA")
     End Sub
 
-    ' Opens the PDF with the system's viewer.
+    ' Opens the PDF with the system's viewer. Mono's Process.Start(file) no longer hands a document on
+    ' to xdg-open (mono/mono#17204), and the viewer takes "/" where the program writes "\".
     Sub PdfRaporGöster(yol As String)
-        Process.Start(yol)
+        Process.Start("xdg-open", """" & yol.Replace("\", "/") & """")
     End Sub
 End Module
