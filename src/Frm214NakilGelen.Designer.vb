@@ -1060,12 +1060,6 @@ Partial Class Frm214NakilGelen
         Me.LBLresimYolu.TabIndex = 10
         Me.LBLresimYolu.Text = ""
         '
-        'PdfAc
-        '
-        '
-        'SaveFileDialog1
-        '
-        '
         'ımageList1
         '
         Me.ımageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth32Bit

@@ -113,7 +113,8 @@ Module Ortam
             Dim düğmeler = CType(f.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Button()).Where(Function(b) b IsNot Nothing).ToList()
             If düğmeler.Count = 0 Then Continue For
             Mesajlar.Add(f.Text & ": " & metin)
-            Dim düğme = If(düğmeler.FirstOrDefault(Function(b) b.DialogResult = Yanıt), düğmeler(0))
+            ' Mono's Yes button has DialogResult None and its No button Cancel: the text names the answer
+            Dim düğme = If(düğmeler.FirstOrDefault(Function(b) b.Text = Yanıt.ToString()), If(düğmeler.FirstOrDefault(Function(b) b.DialogResult = Yanıt), düğmeler(0)))
             düğme.PerformClick()
         Next
     End Sub
