@@ -129,6 +129,8 @@ Module Ortam
         AddHandler zamanlayıcı.Tick, Sub()
                                          Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault()
                                          If f Is Nothing OrElse Not f.Visible Then Return
+                                         ' a Load that calls DoEvents lets the timer tick before it has finished
+                                         If New StackTrace().GetFrames().Any(Function(k) k.GetMethod().Name = "OnLoad") Then Return
                                          zamanlayıcı.Stop()
                                          Try
                                              iş(f)
