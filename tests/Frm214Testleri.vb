@@ -87,33 +87,15 @@ Public Class Frm214Testleri
              "yerno", yerNo, "soruyolu1", soru, "sorugrup", grup)
     End Sub
 
-    ' Starts the main window, opens the screen with its button and, once it has loaded, runs iş on it
-    ' and closes it. Its Load fills the lists with DoEvents between them, so a tick can come in the
-    ' middle of Load: Diyalogda would act on a half-filled screen.
+    ' Starts the main window, opens the screen with its button, runs iş on it and closes it.
     Private Sub Aç(iş As Action(Of Frm214NakilGelen))
         Dim ana As New AnaFrm2
         ana.Show()
-        Dim hata As Exception = Nothing
-        Dim zamanlayıcı As New Timer With {.Interval = 200}
-        AddHandler zamanlayıcı.Tick, Sub()
-                                         Dim f = Application.OpenForms.OfType(Of Frm214NakilGelen)().FirstOrDefault()
-                                         If f Is Nothing OrElse Not f.Visible OrElse New StackTrace().GetFrames().Any(Function(k) k.GetMethod().Name = "OnLoad") Then Return
-                                         zamanlayıcı.Stop()
-                                         Try
-                                             iş(f)
-                                         Catch ex As Exception
-                                             hata = ex
-                                         End Try
-                                         If Not f.IsDisposed Then f.Close()
-                                     End Sub
-        zamanlayıcı.Start()
         Try
-            Tıkla(ana, "BtnNakilGelen")
+            Diyalogda(Of Frm214NakilGelen)(Sub() Tıkla(ana, "BtnNakilGelen"), iş)
         Finally
-            zamanlayıcı.Dispose()
             ana.Close()
         End Try
-        If hata IsNot Nothing Then Throw New Exception(hata.Message, hata)
     End Sub
 
     ' A click on a row of a grid, as the grid raises it.
