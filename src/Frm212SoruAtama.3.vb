@@ -399,7 +399,7 @@ Kapat:
 
     End Sub
 
-    Private Sub Frm212SoruAtama_Load(sender As Object, e As EventArgs)
+    Private Sub Frm212SoruAtama_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.Icon = AnaFrm2.Icon
         Dim frmWidth As Integer = Screen.PrimaryScreen.Bounds.Width
         Dim frmHeight As Integer = Screen.PrimaryScreen.Bounds.Height

@@ -588,7 +588,7 @@ DEVAM1:
 
     End Sub
 
-    Private Sub Frm212SoruAtama_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub Frm212SoruAtama_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         BaglanKapatSinav()
     End Sub
 End Class

@@ -311,7 +311,7 @@ Son:    rs1.Close()
         SınıfSay()
     End Sub
 
-    Private Sub Frm212SoruAtama_Resize(sender As Object, e As EventArgs)
+    Private Sub Frm212SoruAtama_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' For example, a 700-pixel-wide form gives a 200-pixel-wide GroupBox3.
         GroupBox3.Width = Me.Width * 2 / 7
         GroupBox4.Height = Me.Height * 1 / 2
