@@ -96,8 +96,9 @@ Module Genel
         MsgBox("Hata No: " & no & vbCrLf & açıklama, MsgBoxStyle.Critical, "HATA")
     End Sub
 
-    ' Opens the PDF with the system's viewer.
+    ' Opens the PDF with the system's viewer (xdg-open: Mono's shell open of a document fails here);
+    ' a path written with backslashes gets slashes.
     Sub PdfRaporGöster(yol As String)
-        Process.Start(yol)
+        Process.Start("xdg-open", """" & yol.Replace("\", "/") & """")
     End Sub
 End Module
