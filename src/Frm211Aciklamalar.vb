@@ -1,3 +1,3 @@
+' Salon dağıtımı ekranının seçeneklerini anlatan yardım penceresi; Kapat düğmesi onu kapatır.
 Public Class Frm211Aciklamalar
-    Inherits Form
 End Class

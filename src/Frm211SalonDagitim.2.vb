@@ -98,8 +98,10 @@ Partial Public Class Frm211SalonDagitim
                 ' Dağıtımların hazırlıkları biter...
                 ' ................................................................ Öğrenci Dağıt  Başlar..
 
-                If CBoxAynıSalon.Checked = True Then SayımlarDers()
-                DagıtAynıSalon()
+                If CBoxAynıSalon.Checked = True Then
+                    SayımlarDers()
+                    DagıtAynıSalon()
+                End If
                 Application.DoEvents()
 
 CinsiyetDagitimi:

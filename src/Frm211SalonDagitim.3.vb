@@ -180,8 +180,8 @@ Partial Public Class Frm211SalonDagitim
             ' The last matching student wins. If none matches, YanÖgrCins stays empty, as set by
             ' the caller.
             If OList.Rows(i).Cells(6).Value = SalonAdı And
-               OList.Rows(i).Cells(7).Value = YerNo - 1 Then
-                YanÖgrCins = OList.Rows(i).Cells(8).Value
+               OList.Rows(i).Cells(7).Value = CStr(YerNo - 1) Then
+                YanÖgrCins = TurkceYap(OList.Rows(i).Cells(8).Value)
             End If
         Next
         OList = Nothing

@@ -56,6 +56,8 @@ Partial Public Class Frm211SalonDagitim
             Me.Cursor = Cursors.WaitCursor
             DagıtımKontrol()
             DataDagıtımKontrol()
+            ' DataDagıtımKontrol left SınavKodu at the last date row; it goes back to the shown one.
+            SınavKodu = TarihList.Rows(RowindexTrh).Cells(2).Value
             Me.Cursor = Cursors.WaitCursor
             With TarihList
                 rs = New ADODB.Recordset
@@ -137,7 +139,7 @@ HATA:
             Me.Cursor = Cursors.WaitCursor
             Application.DoEvents()
             With TarihList
-                ' RowindexTrh is borrowed as the loop row so DagıtımSil and DagıtımKontrol act on
+                ' RowindexTrh is borrowed as the loop row so DagıtımSil acts on
                 ' each ticked session; the original index is restored after the loop.
                 Dim MaxSırasi As Integer = RowindexTrh
                 For SayacTrh = 0 To .Rows.Count - 1
@@ -153,9 +155,6 @@ HATA:
                         .Rows(SayacTrh).Cells(1).Value = False
                         .Rows(SayacTrh).DefaultCellStyle.BackColor = Color.White
                         Application.DoEvents()
-                        ' This refreshes the status only when the ticked session is the one on
-                        ' screen, because of the guard in DagıtımKontrol.
-                        DagıtımKontrol()
                     End If
                 Next
                 RowindexTrh = MaxSırasi

@@ -206,7 +206,7 @@ HATA:
         End With
         SayımlarSalon()
     End Sub
-    Private Sub Frm211SalonDagitim_Load(sender As Object, e As EventArgs)
+    Private Sub Frm211SalonDagitim_Load(sender As Object, e As EventArgs) Handles Me.Load
         Icon = AnaFrm2.Icon
 
         Dim wdth As Integer = Screen.PrimaryScreen.Bounds.Width

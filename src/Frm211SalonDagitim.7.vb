@@ -304,7 +304,7 @@ Partial Public Class Frm211SalonDagitim
         End With
     End Sub
 
-    Private Sub Frm211SalonDagitim_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub Frm211SalonDagitim_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         BaglanKapatSinav()
     End Sub
 
@@ -362,7 +362,7 @@ hata:   Realhata(Err.Number, Err.Description)
     End Sub
 
 
-    Private Sub Frm211SalonDagitim_Resize(sender As Object, e As EventArgs)
+    Private Sub Frm211SalonDagitim_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' The group box takes a third of the form width, with 440 as the minimum. A width of 1500
         ' gives 500, and 1200 gives 400, which is raised to 440.
         GroupBox1.Width = Me.Width * 2 / 6

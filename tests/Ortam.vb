@@ -113,7 +113,7 @@ Module Ortam
             Dim düğmeler = CType(f.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Button()).Where(Function(b) b IsNot Nothing).ToList()
             If düğmeler.Count = 0 Then Continue For
             Mesajlar.Add(f.Text & ": " & metin)
-            Dim düğme = If(düğmeler.FirstOrDefault(Function(b) b.DialogResult = Yanıt), düğmeler(0))
+            Dim düğme = If(düğmeler.FirstOrDefault(Function(b) b.DialogResult = Yanıt OrElse b.Text = Yanıt.ToString()), düğmeler(0))
             düğme.PerformClick()
         Next
     End Sub
