@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Salon dağıtımı ekranı, ana pencereden bir kullanıcı gibi: iki oturum, dört salon, oturum başına altı öğrenci.
 <TestFixture>
 Public Class Frm211Testleri
@@ -36,7 +34,7 @@ Public Class Frm211Testleri
     Private Sub Açıkken(Of T As Form)(aç As Action, iş As Action(Of T))
         Dim hata As Exception = Nothing
         Dim yapıldı = False
-        Dim gösterildi = GetType(Form).GetField("shown_raised", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim gösterildi = GetType(Form).GetField("shown_raised", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim zamanlayıcı As New Timer With {.Interval = 200}
         AddHandler zamanlayıcı.Tick, Sub()
                                          Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
@@ -68,7 +66,7 @@ Public Class Frm211Testleri
     ' A click on a grid cell: the cell becomes current and the grid raises CellClick.
     Private Sub HücreyeTıkla(grid As DataGridView, sütun As Integer, satır As Integer)
         grid.CurrentCell = grid.Rows(satır).Cells(sütun)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(sütun, satır)})
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(sütun, satır)})
         Application.DoEvents()
     End Sub
 
@@ -106,7 +104,8 @@ Public Class Frm211Testleri
         Tıkla(f, "BtnSalonÖgrenciYükle")
     End Sub
 
-    Private Sub Ekle1(ParamArray alanlarDeğerler As String())
+    ' Adds a seat to the exam file: YerEkle("sınavkodu", "1", "ögrno", "101", ...).
+    Private Sub YerEkle(ParamArray alanlarDeğerler As String())
         BaglanSinav(SınavDosyası)
         Ekle(ConnA, "SınavDagıtım", alanlarDeğerler)
         BaglanKapatSinav()
@@ -143,7 +142,7 @@ Public Class Frm211Testleri
 
     <Test>
     Public Sub SalonVeÖğrenciYükleÖğrencileriVeKayıtlıYerleriGösterir()
-        Ekle1("sınavkodu", "1", "ögrsınıf", "9-A", "ögrno", "101", "dersadı", "9-Matematik", "salonadı", "Z2", "yerno", "3", "binakat", "3", "ögrcinsiyet", "Erkek")
+        YerEkle("sınavkodu", "1", "ögrsınıf", "9-A", "ögrno", "101", "dersadı", "9-Matematik", "salonadı", "Z2", "yerno", "3", "binakat", "3", "ögrcinsiyet", "Erkek")
         Ekranda(Sub(f)
                     Assert.IsFalse(f.BtnDagıtımaBasla.Enabled)
                     Yükle(f)
@@ -360,10 +359,10 @@ Public Class Frm211Testleri
     Public Sub SabitDağıtımÖğrencileriSeçilenOturumdakiYerlerineOturtur()
         For Each s In {"101|9-A|Z2|1", "102|9-A|Z1|1", "201|9-B|Z2|2", "202|9-B|Z1|2", "301|10-A|9-A|4", "302|10-A|9-B|4"}
             Dim b = s.Split("|"c)
-            Ekle1("sınavkodu", "1", "sınavtarihi", "01.06.2026", "ögrno", b(0), "ögrsınıf", b(1), "salonadı", b(2), "yerno", b(3), "binakat", "k" & b(2))
+            YerEkle("sınavkodu", "1", "sınavtarihi", "01.06.2026", "ögrno", b(0), "ögrsınıf", b(1), "salonadı", b(2), "yerno", b(3), "binakat", "k" & b(2))
         Next
         ' already seated in session 2, and a seat of session 1 already taken in session 2
-        Ekle1("sınavkodu", "2", "ögrno", "101", "ögrsınıf", "9-A", "salonadı", "9-B", "yerno", "4")
+        YerEkle("sınavkodu", "2", "ögrno", "101", "ögrsınıf", "9-A", "salonadı", "9-B", "yerno", "4")
         Ekranda(Sub(f)
                     HücreyeTıkla(f.TarihList, 3, 1)
                     Yükle(f)
