@@ -127,8 +127,8 @@ Module Ortam
         Dim hata As Exception = Nothing
         Dim zamanlayıcı As New Timer With {.Interval = 200}
         AddHandler zamanlayıcı.Tick, Sub()
-                                         Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                                         If f Is Nothing OrElse Not f.Visible Then Return
+                                         Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                         If f Is Nothing Then Return
                                          ' a Load that calls DoEvents lets the timer tick before it has finished
                                          If New StackTrace().GetFrames().Any(Function(k) k.GetMethod().Name = "OnLoad") Then Return
                                          zamanlayıcı.Stop()
