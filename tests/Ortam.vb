@@ -125,18 +125,24 @@ Module Ortam
     ' Runs aç, which opens a modal form; once a form of type T is shown, runs iş on it and closes it.
     Sub Diyalogda(Of T As Form)(aç As Action, iş As Action(Of T))
         Dim hata As Exception = Nothing
+        Dim yapıldı = False
         Dim zamanlayıcı As New Timer With {.Interval = 200}
         AddHandler zamanlayıcı.Tick, Sub()
                                          Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
                                          If f Is Nothing Then Return
                                          ' a Load that calls DoEvents lets the timer tick before it has finished
                                          If New StackTrace().GetFrames().Any(Function(k) k.GetMethod().Name = "OnLoad") Then Return
-                                         zamanlayıcı.Stop()
-                                         Try
-                                             iş(f)
-                                         Catch ex As Exception
-                                             hata = ex
-                                         End Try
+                                         If Not yapıldı Then
+                                             yapıldı = True
+                                             zamanlayıcı.Stop()
+                                             Try
+                                                 iş(f)
+                                             Catch ex As Exception
+                                                 hata = ex
+                                             End Try
+                                             zamanlayıcı.Start()
+                                         End If
+                                         ' a close that comes before the form is shown is lost: it is repeated until the form is gone
                                          If Not f.IsDisposed Then f.Close()
                                      End Sub
         zamanlayıcı.Start()
