@@ -11,6 +11,9 @@ out=tests/bin/Debug/net48
 # the runner lies beside the program, so that Application.StartupPath is the program's folder
 cp -r ~/.nuget/packages/nunit.consolerunner/3.16.3/tools/. $out/
 rm -f $out/TestResult.xml
+# with no sound card, each beep (AutoMessage) leaves a thread spinning in Mono's player: beeps go to ALSA's null device
+printf 'pcm.!default { type null }\n' > $out/alsa-null.conf
+export ALSA_CONFIG_PATH=/usr/share/alsa/alsa.conf:$PWD/$out/alsa-null.conf
 cd $out
 MONO_IOMAP=all mono nunit3-console.exe zenteRen.Tests.dll --inprocess --noheader "$@" || true
 python3 - <<'PY'
