@@ -14,5 +14,10 @@ if [ ! -f $out/AnaVeritabani.db ]; then
   sqlite3 $out/AnaVeritabani.db < src/AnaVeritabani.sql
   sqlite3 $out/AnaVeritabani.db "insert into KurumBilgileri (sinavdosyayolu) values ('$PWD/$out/SinavDosyasi.db')"
 fi
+# with no sound card, each beep (AutoMessage) leaves a thread spinning in Mono's player: beeps go to ALSA's null device
+if [ ! -e /proc/asound/card0 ]; then
+  printf 'pcm.!default { type null }\n' > $out/alsa-null.conf
+  export ALSA_CONFIG_PATH=/usr/share/alsa/alsa.conf:$PWD/$out/alsa-null.conf
+fi
 cd $out
 MONO_IOMAP=all exec mono zenteRen.exe
