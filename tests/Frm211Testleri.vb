@@ -27,39 +27,11 @@ Public Class Frm211Testleri
         BaglanKapatSinav()
     End Sub
 
-    ' Runs aç, which opens a modal form of type T; once the form has been shown, runs iş on it and
-    ' closes it. Shown, not only visible: under Mono a form is visible while its Load still runs (and
-    ' lets the message loop run). A close that comes too early is lost, so it is repeated until the
-    ' form is gone.
-    Private Sub Açıkken(Of T As Form)(aç As Action, iş As Action(Of T))
-        Dim hata As Exception = Nothing
-        Dim yapıldı = False
-        Dim gösterildi = GetType(Form).GetField("shown_raised", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Dim zamanlayıcı As New Timer With {.Interval = 200}
-        AddHandler zamanlayıcı.Tick, Sub()
-                                         Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                         If f Is Nothing OrElse Not CBool(gösterildi.GetValue(f)) Then Return
-                                         If Not yapıldı Then
-                                             yapıldı = True
-                                             Try
-                                                 iş(f)
-                                             Catch ex As Exception
-                                                 hata = ex
-                                             End Try
-                                         End If
-                                         If Not f.IsDisposed Then f.Close()
-                                     End Sub
-        zamanlayıcı.Start()
-        aç()
-        zamanlayıcı.Dispose()
-        If hata IsNot Nothing Then Throw New Exception(hata.Message, hata)
-    End Sub
-
     ' Opens the screen from the main window, runs iş on it and closes it.
     Private Sub Ekranda(iş As Action(Of Frm211SalonDagitim))
         Using ana As New AnaFrm2
             ana.Show()
-            Açıkken(Of Frm211SalonDagitim)(Sub() Tıkla(ana, "BtnSalonDagitim"), iş)
+            Diyalogda(Of Frm211SalonDagitim)(Sub() Tıkla(ana, "BtnSalonDagitim"), iş)
         End Using
     End Sub
 
@@ -366,13 +338,13 @@ Public Class Frm211Testleri
         Ekranda(Sub(f)
                     HücreyeTıkla(f.TarihList, 3, 1)
                     Yükle(f)
-                    Açıkken(Of Frm211SabitDagitim)(Sub() Tıkla(f, "BtnSabitDagitim"),
-                                                     Sub(d)
-                                                         Dim liste = Denetim(Of DataGridView)(d, "SınavList")
-                                                         Assert.AreEqual(1, liste.Rows.Count)
-                                                         Assert.AreEqual("1 01.06.2026", liste.Rows(0).Cells(0).Value & " " & liste.Rows(0).Cells(1).Value)
-                                                         Tıkla(d, "BtnSabitDagit")
-                                                     End Sub)
+                    Diyalogda(Of Frm211SabitDagitim)(Sub() Tıkla(f, "BtnSabitDagitim"),
+                                                       Sub(d)
+                                                           Dim liste = Denetim(Of DataGridView)(d, "SınavList")
+                                                           Assert.AreEqual(1, liste.Rows.Count)
+                                                           Assert.AreEqual("1 01.06.2026", liste.Rows(0).Cells(0).Value & " " & liste.Rows(0).Cells(1).Value)
+                                                           Tıkla(d, "BtnSabitDagit")
+                                                       End Sub)
                 End Sub)
         Assert.AreEqual("101:9-B/4 102:Z1/1 201:Z2/2 202:Z1/2 301:9-A/4", Yerler("2"))
         Dim ayşe = Sınav("select sınavtarihi, sınavgünü, sınavsaati, ögradısoyadı, dersadı, ögrcinsiyet, ögryabancıdil, binakat, sıra, soruyolu1, sorugrup, görevliögretmen, dgtmkodu, atamakayıt, girmedi from SınavDagıtım where sınavkodu='2' and ögrno='102'")(0)
@@ -383,13 +355,13 @@ Public Class Frm211Testleri
     Public Sub AçıklamalarYardımıGösterirKapatEkranıKapatır()
         Dim kapandı As Boolean = False
         Ekranda(Sub(f)
-                    Açıkken(Of Frm211Aciklamalar)(Sub() Tıkla(f, "Button1"),
-                                                    Sub(d)
-                                                        Dim metin = Denetim(Of TextBox)(d, "TxtAçıklama").Text
-                                                        For Each konu In {"Karma", "KIZ", "kız erkek ayrı", "Yatay", "Dikey", "kendi sınıfına", "OTOMATİK DAĞIT", "SABİT DAĞITIM", "DAĞITILMAYANLAR"}
-                                                            StringAssert.Contains(konu, metin)
-                                                        Next
-                                                    End Sub)
+                    Diyalogda(Of Frm211Aciklamalar)(Sub() Tıkla(f, "Button1"),
+                                                      Sub(d)
+                                                          Dim metin = Denetim(Of TextBox)(d, "TxtAçıklama").Text
+                                                          For Each konu In {"Karma", "KIZ", "kız erkek ayrı", "Yatay", "Dikey", "kendi sınıfına", "OTOMATİK DAĞIT", "SABİT DAĞITIM", "DAĞITILMAYANLAR"}
+                                                              StringAssert.Contains(konu, metin)
+                                                          Next
+                                                      End Sub)
                     Tıkla(f, "BtnKapat")
                     kapandı = Not f.Visible
                 End Sub)
