@@ -135,6 +135,7 @@ CinsiyetDagitimi:
                     End If
 
                 End While 'cinsiyet için Do While biter
+                If Dagıtımİptal Then Me.Close() : Exit Sub
 
                 ' .................................................................... Öğrenci Dağıt  Biter..
                 DagıtımKontrol()

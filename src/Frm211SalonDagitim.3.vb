@@ -190,6 +190,7 @@ Partial Public Class Frm211SalonDagitim
     Sub ÖgrenciBul2()
         On Error Resume Next
         Yerleşti = False
+        If Dagıtımİptal Then Exit Sub
         YanÖgrCins = ""
         Dim Y = 0
         Dim XX = 1
@@ -246,10 +247,11 @@ Partial Public Class Frm211SalonDagitim
                         DersDgtErkekSayısı += 1
                     ElseIf ÖgrenciList.Rows(N).Cells(8).Value = "" Then
                         ' A student with no gender stops the run. The student's identifying
-                        ' details are shown before the form closes.
+                        ' details are shown; the button's handler then closes the form unsaved.
                         Dim X0 = ÖgrenciList.Rows(N).Cells(2).Value & " - " & ÖgrenciList.Rows(N).Cells(3).Value & " - " & ÖgrenciList.Rows(N).Cells(4).Value
                         MsgBox(X0 & vbNewLine & "Öğrenci cinsiyeti belli değil. Dağıtım iptal edilecek.", MsgBoxStyle.Critical, "UYARI")
-                        Me.Close()
+                        Dagıtımİptal = True
+                        Exit Sub
                     End If
 
                     ÖgrenciList.Rows(N).Cells(6).Value = SalonAdı

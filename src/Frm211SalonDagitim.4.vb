@@ -25,6 +25,8 @@ Partial Public Class Frm211SalonDagitim
 
         Durdur = False
         Btniptal.Enabled = True
+        ' Each session's reload clears the hall ticks; "Tümü" as ticked now ticks them again.
+        Dim TümSalonlar As Boolean = CBoxTümü.Checked
 
         For Rowindex = 0 To TarihList.Rows.Count - 1
             ' Rows with a value in column 6 are skipped, so a rerun only handles the sessions
@@ -45,6 +47,7 @@ Partial Public Class Frm211SalonDagitim
                 TarihSeçimi2()
                 EnbFalse()
                 SalonÖgrenciYükle()                          ' <- DERS AD,SAY,KİŞİ VB. AYARLANIYOR.
+                CBoxTümü.Checked = TümSalonlar
 
                 DagıtımKontrol()
 
@@ -97,6 +100,7 @@ Partial Public Class Frm211SalonDagitim
                         Exit Do
                     End If
                 Loop
+                If Dagıtımİptal Then Me.Close() : Exit Sub
 
                 DagıtımKontrol()
                 BtnDgtDersSil.Enabled = False
@@ -582,10 +586,10 @@ hata100:
                                 ElseIf .Rows(N).Cells(8).Value = "" Then
                                     Dim ögrenciBilgi As String = .Rows(N).Cells(2).Value & " - " & .Rows(N).Cells(3).Value & " - " & .Rows(N).Cells(4).Value
                                     ' An empty gender stops the whole distribution and closes the
-                                    ' form, because the per-gender subject counts cannot be kept
-                                    ' right.
+                                    ' form (in the button's handler), because the per-gender
+                                    ' subject counts cannot be kept right.
                                     MsgBox(ögrenciBilgi & vbNewLine & "Öğrenci cinsiyeti belli değil. Dağıtım iptal edilecek.", MsgBoxStyle.Critical, "UYARI")
-                                    Me.Close()
+                                    Dagıtımİptal = True
                                     GoTo Sıra4
                                 End If
 

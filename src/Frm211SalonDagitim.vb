@@ -109,6 +109,7 @@ Partial Public Class Frm211SalonDagitim
     Private OrtDgtmYapılamadı As Boolean
     Private DagitimKriterleri As String
     Private Durdur As Boolean
+    Private Dagıtımİptal As Boolean
     Private Colindex As Integer
     Private ÖgrenciSınıf As String
     Private ÖgrenciNo As String

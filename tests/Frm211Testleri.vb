@@ -283,6 +283,42 @@ Public Class Frm211Testleri
     End Sub
 
     <Test>
+    Public Sub OtomatikDağıtTümüSeçiliykenHerOturumuBütünSalonlaraOturtur()
+        Ekranda(Sub(f)
+                    Yükle(f)
+                    f.CBoxTümü.Checked = True
+                    Tıkla(f, "BtnOtoDagıt")
+                End Sub)
+        For Each kod In {"1", "2"}
+            Dim yerler = Sınav("select ögrno, salonadı, yerno from SınavDagıtım where sınavkodu='" & kod & "'")
+            Assert.AreEqual(6, yerler.Select(Function(s) s(0)).Distinct().Count())
+            Assert.AreEqual("9-A/1 9-A/5 9-B/1 9-B/5 Z1/1 Z2/1", String.Join(" ", yerler.Select(Function(s) s(1) & "/" & s(2)).OrderBy(Function(s) s)))
+        Next
+    End Sub
+
+    <Test>
+    Public Sub CinsiyetiBoşÖğrenciDağıtımıKaydetmedenDurdururEkranKapanırProgramSürer()
+        Ekle(conn, "Ögrencidersleri", "ögrsınıf", "9-A", "ögrno", "105", "ögrad", "Ada Nur", "ögrcins", "", "dersadı", "9-Matematik", "sınavkodu", "1")
+        Ekle(conn, "Ögrenciler", "sınıf", "9-A", "okulno", "105", "adısoyadı", "Ada Nur", "AynıSalon", "True")
+        ' by hand through the random search, then Otomatik Dağıt through the own-classroom step
+        For Each kendi In {False, True}
+            Mesajlar.Clear()
+            Dim kapandı As Boolean = False
+            Ekranda(Sub(f)
+                        Yükle(f)
+                        f.CBoxTümü.Checked = True
+                        f.CBoxAynıSalon.Checked = kendi
+                        Tıkla(f, If(kendi, "BtnOtoDagıt", "BtnDagıtımaBasla"))
+                        kapandı = Not f.Visible
+                    End Sub)
+            Assert.IsTrue(kapandı)
+            ' the warning is the last thing shown: nothing of the run goes on after it
+            Assert.That(Mesajlar.Last(), Does.Contain("9-A - 105 - Ada Nur").And.Contain("cinsiyeti belli değil"), String.Join(vbLf, Mesajlar))
+            Assert.AreEqual("", Yerler("1"))
+        Next
+    End Sub
+
+    <Test>
     Public Sub DağıtımSilVeDersSilYerleriSiler()
         Ekranda(Sub(f)
                     Yükle(f)
