@@ -46,6 +46,7 @@ Partial Public Class Frm212SoruAtama
                 End If
             Next
         End With
+        ÖgrenciList.Rows.Clear()
         ListeAktar(False)
         SınıfSay()
         Application.DoEvents()

@@ -40,6 +40,7 @@ Devam:
             Me.ÖgrenciList0.Rows(ii - 1).Cells(6).Value = rs.Fields("soruyolu1").Value & ""
             Me.ÖgrenciList0.Rows(ii - 1).Cells(7).Value = rs.Fields("sorugrup").Value & ""
             Me.ÖgrenciList0.Rows(ii - 1).Cells(8).Value = True
+            AyrıSoruÖgr(rs.Fields("ögrsınıf").Value & "", rs.Fields("ögrno").Value & "")
             If Ayrısoruögrenci = True Then
                 Me.ÖgrenciList0.Rows(ii - 1).Cells(9).Value = True
             End If
@@ -72,7 +73,6 @@ Kapat:
     End Function
 
     Public Sub AyrıSoruÖgr(xSınıf As String, xOkulno As String)
-        ' Only reset here. This method never sets Ayrısoruögrenci to True.
         Ayrısoruögrenci = False
         AyrıSoru = False
         Dim xAktif As String = ""
@@ -81,8 +81,9 @@ Kapat:
         rs0.Open(qurs, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If rs0.EOF And rs0.BOF Then GoTo Kapat
         rs0.MoveFirst()
-        ' Empty values keep AyrıSoru False. Any non-empty value must be text that CBool accepts.
-        If rs0.Fields("ayrısoru").Value & "" <> "" Then AyrıSoru = CBool(rs0.Fields("ayrısoru").Value & "")
+        ' Empty values keep Ayrısoruögrenci False. Any non-empty value must be text that CBool
+        ' accepts.
+        If rs0.Fields("ayrısoru").Value & "" <> "" Then Ayrısoruögrenci = CBool(rs0.Fields("ayrısoru").Value & "")
 Kapat:
         rs0.Close()
         rs0 = Nothing

@@ -491,6 +491,8 @@ DEVAM1:
                 End If
             Next
         End With
+        ' Atanan counts every listed student that holds a question, not only this save.
+        ÖgrenciSay()
         Bar1.Visible = False
         Me.Cursor = Cursors.Default
         Me.Enabled = True

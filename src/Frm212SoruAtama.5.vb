@@ -278,6 +278,7 @@ son:        rs.Close()
         ' class name.
         query = "select * from DersÖgretmenleri where dersadı='" & Replace(DrsAd, "'", "''") & "' and sınıfadı='" & Replace(DrsSınıf, "'", "''") & "'"
 
+        DrsÖgrt = ""
         rs1 = New ADODB.Recordset
         ' The teacher table is read through conn, not ConnA.
         rs1.Open(query, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
@@ -286,8 +287,7 @@ son:        rs.Close()
             GoTo Son
         Else
             rs1.MoveFirst()
-            ' When several rows match, the last teacher wins. When none match, DrsÖgrt is not
-            ' reset and keeps the value from the previous call.
+            ' When several rows match, the last teacher wins. When none match, DrsÖgrt stays empty.
             Do Until rs1.EOF
                 DrsÖgrt = rs1.Fields("ögretmenadı").Value & ""
                 rs1.MoveNext()

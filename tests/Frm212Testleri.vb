@@ -308,7 +308,7 @@ Public Class Frm212Testleri
     ' --- rules the jobs rest on ---
 
     <Test>
-    Public Sub EkleYalnızİşaretliSınıflarınÖğrencileriniAlır()
+    Public Sub EkleYalnızİşaretliSınıflarınÖğrencileriniAlırSonrakiEkleHerÖğrenciyiBirKezListeler()
         Ekranda(Sub(f)
                     HücreyeTıkla(f.DersList, 1, 1)
                     HücreyeTıkla(f.SınıfList, 1, 1)
@@ -316,6 +316,41 @@ Public Class Frm212Testleri
                     Tıkla(f, "BtnEkle")
                     Assert.AreEqual({"Burak Can", "Ali Veli", "Cem Ak"}, Sütun(f.ÖgrenciList, 3))
                     Assert.AreEqual({"9-B"}, Sütun(f.SınıfList, 2))
+                    HücreyeTıkla(f.SınıfList, 0, 1)
+                    Tıkla(f, "BtnEkle")
+                    Assert.AreEqual({"Burak Can", "Deniz Su", "Ali Veli", "Zeynep Kaya", "Cem Ak"}, Sütun(f.ÖgrenciList, 3))
+                End Sub)
+    End Sub
+
+    <Test>
+    Public Sub ÖğretmeniOlmayanSınıfBaşkaSınıfınÖğretmeniniGöstermez()
+        Sınavda("insert into SınavDagıtım (sınavkodu, dersadı, ögrsınıf, ögrno, ögradısoyadı, salonadı, yerno) values ('S2', '10-Fizik', '10-B', '401', 'Ece Ay', 'Salon2', '3')")
+        Ekranda(Sub(f) Assert.AreEqual({"Can Demir", ""}, Sütun(f.SınıfList, 3)))
+    End Sub
+
+    <Test>
+    Public Sub AtananKayıtlardanSonraSorusuOlanBütünÖğrencileriSayar()
+        Ekranda(Sub(f)
+                    MatematikEkle(f)
+                    f.ComboGrupSayısı.SelectedIndex = 1
+                    PdfSeç(f, Kaynak)
+                    Tıkla(f, "BtnKaydet")
+                    Assert.AreEqual("3", f.LBLatanan.Text)
+                    f.GrpB.PerformClick()
+                    Tıkla(f, "BtnKaydet")
+                    Assert.AreEqual("5", f.LBLatanan.Text)
+                End Sub)
+    End Sub
+
+    <Test>
+    Public Sub ÖğrencininAyrıSoruİşaretiGösterilirSatırıBoyanır()
+        Ekle(conn, "Ögrenciler", "sınıf", "9-A", "okulno", "103", "ayrısoru", "True")
+        Ekle(conn, "Ögrenciler", "sınıf", "9-B", "okulno", "205", "ayrısoru", "True")
+        Ekranda(Sub(f)
+                    MatematikEkle(f)
+                    Assert.AreEqual({"", "", "", "True", "True"}, Sütun(f.ÖgrenciList, 9))
+                    ' the course's flag too (Zeynep Kaya): Bisque
+                    Assert.AreEqual({Color.Yellow, Color.Bisque}, {4, 3}.Select(Function(i) f.ÖgrenciList.Rows(i).DefaultCellStyle.BackColor).ToArray())
                 End Sub)
     End Sub
 
