@@ -297,6 +297,7 @@ TekrarYaz:
         ElseIf Fitalik = True Then
             CELL = New PdfPCell(New Phrase("", Font7b))
         End If
+        Dim EtiketFont = CELL.Phrase.Font
 
         ' This is the usable A4 area less 10 pt: 595 - 20 - 10 = 565 wide and 842 - 20 - 10 = 812
         ' high. For 12 labels (3 x 4), SatYük = 812 / 4 = 203 pt. Assigning to Long rounds, so 565
@@ -324,7 +325,7 @@ TekrarYaz:
 
                 If SayaçSalon > .Rows.Count - 1 Then
                     Yazi = ""
-                    CELL = New PdfPCell(New Phrase(Yazi, Font8))
+                    CELL = New PdfPCell(New Phrase(Yazi, EtiketFont))
                     CELL.HorizontalAlignment = 1
                     CELL.MinimumHeight = SatYük
                     tablo.AddCell(CELL)
@@ -381,7 +382,7 @@ TekrarYaz:
                         End With
 
                         Yazi &= ByrGrd & vbNewLine
-                        CELL = New PdfPCell(New Phrase(Yazi, Font8))
+                        CELL = New PdfPCell(New Phrase(Yazi, EtiketFont))
                         CELL.HorizontalAlignment = 1
                         ' 5 is Element.ALIGN_MIDDLE and 1 is ALIGN_CENTER.
                         CELL.VerticalAlignment = 5

@@ -69,6 +69,7 @@ LblYeniDenme:
         ElseIf Fitalik = True Then
             pdfcell = New PdfPCell(New Phrase("", Font7b))
         End If
+        Dim EtiketFont = pdfcell.Phrase.Font
 
         ' A4 is 595 x 842 points, so with 10-point margins and 10 points of slack this gives 565 x
         ' 812. With 4 rows, SatYük is 812 / 4 = 203. MinimumHeight lets a cell grow past that if
@@ -96,7 +97,7 @@ LblYeniDenme:
 
                 If j > (.Rows.Count - 1) Then
                     Yazi = ""
-                    pdfcell = New PdfPCell(New Phrase(Yazi, Font8))
+                    pdfcell = New PdfPCell(New Phrase(Yazi, EtiketFont))
                     pdfcell.HorizontalAlignment = Element.ALIGN_CENTER
                     pdfcell.MinimumHeight = SatYük
                     pdfTable.AddCell(pdfcell)
@@ -107,7 +108,7 @@ LblYeniDenme:
                 ' session date and time.
                 Yazi = Yazi & vbCrLf & .Rows(j).Cells(1).Value & vbCrLf & SınavTarihi & " / " & SınavSaati
 
-                pdfcell = New PdfPCell(New Phrase(Yazi, Font8))
+                pdfcell = New PdfPCell(New Phrase(Yazi, EtiketFont))
                 pdfcell.HorizontalAlignment = Element.ALIGN_CENTER
                 pdfcell.VerticalAlignment = Element.ALIGN_MIDDLE
                 pdfcell.MinimumHeight = SatYük

@@ -291,6 +291,30 @@ Public Class Rpr107Testleri
     End Sub
 
     <Test>
+    Public Sub PaketVeDersAdıEtiketleriSeçilenYazıTipindeYazılır()
+        ' iTextSharp draws a bold style as filled and stroked text (2 Tr), an italic one slanted
+        Dim Biçim = Function()
+                        Dim okuyucu As New iTextSharp.text.pdf.PdfReader(PdfYolu("sinavpaketkapagi_"))
+                        Dim içerik = Text.Encoding.ASCII.GetString(okuyucu.GetPageContent(1))
+                        okuyucu.Close()
+                        Return If(içerik.Contains(vbLf & "2 Tr"), "kalın", "") & If(içerik.Contains("0.21256"), "italik", "")
+                    End Function
+        Aç(Sub(f)
+               Dim tip = Denetim(Of ComboBox)(f, "ComboPaketYazıtipi")
+               Assert.AreEqual("Normal", tip.Text)
+               Rapor(f, "BtnYazPaket")
+               Assert.AreEqual("", Biçim())
+               Rapor(f, "BtnYazDersAdi")
+               Assert.AreEqual("", Biçim())
+               tip.Text = "Kalın"
+               Rapor(f, "BtnYazPaket")
+               Assert.AreEqual("kalın", Biçim())
+               Rapor(f, "BtnYazDersAdi")
+               Assert.AreEqual("kalın", Biçim())
+           End Sub)
+    End Sub
+
+    <Test>
     Public Sub KapatEkranıKapatırVeSınavDosyasınıBırakır()
         Dim açıkken As Boolean
         Aç(Sub(f)
