@@ -48,5 +48,7 @@ Public Class ProgramTestleri
         zamanlayıcı.Dispose()
         Assert.AreEqual("Kaydedildi.", metin)
         Assert.IsTrue(kendiKapandı)
+        ' it stays up for a while before it closes itself
+        Assert.GreaterOrEqual((DateTime.Now - başla).TotalSeconds, 1)
     End Sub
 End Class
