@@ -249,6 +249,7 @@ Public Class Frm112AtananDersler
                     Else
                         'kayıt var varsa yapılacak tıklatılan zaten seçilmiş durumda
                     End If
+                    rs.Close()
                 End If
             Next
         End With
@@ -296,6 +297,7 @@ Public Class Frm112AtananDersler
         Exit Sub
 L0:
         Me.Enabled = True
+        Cursor = Cursors.Default
         Realhata(Err.Number, Err.Description)
     End Sub
 
