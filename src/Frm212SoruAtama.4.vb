@@ -13,7 +13,7 @@ Partial Public Class Frm212SoruAtama
         With ÖgrenciList
             Bar1.Visible = True
             Bar1.Minimum = 0
-            Bar1.Maximum = .Rows.Count - 1
+            Bar1.Maximum = .Rows.Count
             Dim i As Integer
             For i = 0 To .Rows.Count - 1
                 ' Column 8 is the selection checkbox. Only ticked rows are cleared.
@@ -26,7 +26,7 @@ Partial Public Class Frm212SoruAtama
                     For j = 0 To ÖgrenciList0.Rows.Count - 1
                         ' ÖgrenciList0 is kept in step by matching class and number. The match is
                         ' not by row index, since the two grids may order rows differently.
-                        If ÖgrenciList0.Rows(j).Cells(4).Value = ÖgrSınıf And ÖgrenciList0.Rows(j).Cells(5).Value = ÖgrNo Then ÖgrenciList0.Rows(j).Cells(6).Value = Nothing
+                        If ÖgrenciList0.Rows(j).Cells(4).Value = ÖgrSınıf And ÖgrenciList0.Rows(j).Cells(5).Value = ÖgrNo Then ÖgrenciList0.Rows(j).Cells(6).Value = Nothing : ÖgrenciList0.Rows(j).Cells(7).Value = Nothing
                     Next
                     Bar1.Value = i
                     SorguYaz1 = "select * from SınavDagıtım where ögrsınıf='" & Replace(ÖgrSınıf, "'", "''") & "' and ögrno='" & Replace(ÖgrNo, "'", "''") & "' and dersadı='" & Replace(DersAdı, "'", "''") & "'"
@@ -151,6 +151,7 @@ Partial Public Class Frm212SoruAtama
 
         LBLsayfaSayisi.Text = M.Count.ToString
 
+        sr.Close()
         dosya = Nothing
         sr = Nothing
         pdf = Nothing
@@ -158,6 +159,7 @@ Partial Public Class Frm212SoruAtama
         M = Nothing
         Exit Sub
 h1:
+        If dosya IsNot Nothing Then dosya.Close()
         Realhata(Err.Number, Err.Description)
 
     End Sub
@@ -196,17 +198,16 @@ h1:
         Me.Cursor = Cursors.WaitCursor
 
         ' Slashes are removed so the course name cannot introduce subfolders into the file name.
-        ' DersAdı itself is replaced, so the later database lookups in SoruKaydet use the name
-        ' without slashes.
+        ' DersAdı itself is kept, so the later database lookups in SoruKaydet find the course's
+        ' rows.
         Dim ddd As String = ""
         For i As Integer = 1 To DersAdı.ToString.Length
             Dim uuu = Mid(DersAdı, i, 1)
             If uuu = "\" Or uuu = "/" Then Continue For
             ddd = ddd & uuu
         Next
-        DersAdı = ddd
 
-        yaz2 = GecersizKarakterleriDuzelt(DersAdı & "-" & Grp)
+        yaz2 = GecersizKarakterleriDuzelt(ddd & "-" & Grp)
         If Not My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\sorular") Then My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\sorular")
         ' Finds the first unused numbered file name, so earlier booklets are never overwritten.
         ' For example, "Matematik-A0.pdf" exists, so "Matematik-A1.pdf" is written.
@@ -225,6 +226,7 @@ h1:
         Dim dosya As New FileStream(yaz1, FileMode.Open, FileAccess.Read)
         Dim sr As New StreamReader(dosya)
         Dim pdf As String = sr.ReadToEnd
+        sr.Close()
 
         Const Pattern As String = "/Type\s*/Page[^s]"
         Dim R As New Regex(Pattern)
@@ -436,6 +438,7 @@ DEVAM1:
             doc11.NewPage()
         Next
         doc11.Close()
+        doc1.Close()
 
         BittiMi = True
     End Sub
@@ -459,7 +462,7 @@ DEVAM1:
         Bar1.Visible = True
         With ÖgrenciList
             Bar1.Minimum = 0
-            Bar1.Maximum = .Rows.Count - 1
+            Bar1.Maximum = .Rows.Count
             Dim i As Integer
             For i = 0 To .Rows.Count - 1
                 Application.DoEvents()

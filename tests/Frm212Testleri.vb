@@ -239,6 +239,17 @@ Public Class Frm212Testleri
     End Sub
 
     <Test>
+    Public Sub KaydetEğikÇizgiliDersinÖğrencilerineKaydeder()
+        Sınavda("update SınavDagıtım set dersadı='9-Matematik/Geometri' where dersadı='9-Matematik'")
+        Ekranda(Sub(f)
+                    MatematikEkle(f)
+                    PdfSeç(f, Kaynak)
+                    Tıkla(f, "BtnKaydet")
+                End Sub)
+        Assert.AreEqual({"5"}, Sınavdan("select count(*) from SınavDagıtım where soruyolu1 like '%9-MatematikGeometri-A0.pdf' and sorugrup='A'"))
+    End Sub
+
+    <Test>
     Public Sub KaydetPdfSeçilmedenUyarırVeHiçbirŞeyKaydetmez()
         Ekranda(Sub(f)
                     MatematikEkle(f)
