@@ -118,6 +118,7 @@ Kapat:
             Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
+        ToplamAtanan = Val(Me.LBLatanan.Text)
 10:
         With Me.ÖgrenciList
             SonSatir = .Rows.Count - 1
@@ -230,6 +231,7 @@ Kapat:
 10:
         With Me.ÖgrenciList
             i = 1
+            ToplamAtanan = Val(Me.LBLatanan.Text)
             qurs = "select * from SınavDagıtım where dersadı='" & Replace(DersAdı, "'", "''") & "'" _
             & " and ögrsınıf='" & Replace(SınıfAdı, "'", "''") & "'"
             rs = New ADODB.Recordset
@@ -251,7 +253,7 @@ Kapat:
                 If Me.ÖgrenciList.Rows(ÖgrSay - 1).Cells(6).Value = "x" Then
                     Me.ÖgrenciList.Rows(ÖgrSay - 1).Cells(6).Value = Nothing
                 End If
-                ToplamAtanan = Val(Me.LBLatanan.Text) + 1
+                ToplamAtanan = ToplamAtanan + 1
                 ÖgrSay += 1
 50:
                 rs.MoveNext()
