@@ -477,12 +477,13 @@ TekrarYaz:
     Sub PaketVerileri()
 
         EtiketSayısı = Val(ComboPaketSayfa.Text)
-        ' Only "Normal" clears the flags. The other choices only set them, so a flag stays True
-        ' from an earlier run until "Normal" is picked.
+        ' Each choice sets both flags, so nothing of an earlier run's style is kept.
         Select Case ComboPaketYazıtipi.Text
             Case "Kalın"
                 Fbold = True
+                Fitalik = False
             Case "İtalik"
+                Fbold = False
                 Fitalik = True
             Case "Kalın-İtalik"
                 Fbold = True

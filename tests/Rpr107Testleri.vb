@@ -311,6 +311,16 @@ Public Class Rpr107Testleri
                Assert.AreEqual("kalın", Biçim())
                Rapor(f, "BtnYazDersAdi")
                Assert.AreEqual("kalın", Biçim())
+               ' a style picked after another keeps nothing of the one before
+               tip.Text = "İtalik"
+               Rapor(f, "BtnYazDersAdi")
+               Assert.AreEqual("italik", Biçim())
+               tip.Text = "Kalın-İtalik"
+               Rapor(f, "BtnYazPaket")
+               Assert.AreEqual("kalınitalik", Biçim())
+               tip.Text = "Kalın"
+               Rapor(f, "BtnYazPaket")
+               Assert.AreEqual("kalın", Biçim())
            End Sub)
     End Sub
 
