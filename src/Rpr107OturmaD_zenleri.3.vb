@@ -438,6 +438,8 @@ L1:
     End Sub
     Private Sub SalonList_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles SalonList.CellClick
         Dim DRW As DataGridView
+        ' A click on a column header comes with row -1: no hall is clicked.
+        If e.RowIndex < 0 Then Exit Sub
         DRW = SalonList
         RowindexSLN = DRW.CurrentCell.RowIndex
         If e.ColumnIndex = 1 Then
