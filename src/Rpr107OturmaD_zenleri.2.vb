@@ -307,6 +307,8 @@ TekrarYaz:
         SütGen = (Genişlik) / (SütunSayısı)
         SatYük = Yükseklik / SatırSayısı
 
+        ' The screen takes no clicks while the labels are made, as DoEvents below lets them in.
+        Me.Enabled = False
         With SalonList
             CircleBar0.Maximum = .Rows.Count - 1
             Me.LBLbar0.Text = ""
@@ -397,6 +399,7 @@ TekrarYaz:
             Next
 
         End With
+        Me.Enabled = True
 
         pdfDoc.Add(tablo)
 
