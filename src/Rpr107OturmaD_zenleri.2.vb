@@ -307,6 +307,8 @@ TekrarYaz:
         SütGen = (Genişlik) / (SütunSayısı)
         SatYük = Yükseklik / SatırSayısı
 
+        ' The screen takes no clicks while the labels are made, as DoEvents below lets them in.
+        Me.Enabled = False
         With SalonList
             CircleBar0.Maximum = .Rows.Count - 1
             Me.LBLbar0.Text = ""
@@ -397,6 +399,7 @@ TekrarYaz:
             Next
 
         End With
+        Me.Enabled = True
 
         pdfDoc.Add(tablo)
 
@@ -477,12 +480,13 @@ TekrarYaz:
     Sub PaketVerileri()
 
         EtiketSayısı = Val(ComboPaketSayfa.Text)
-        ' Only "Normal" clears the flags. The other choices only set them, so a flag stays True
-        ' from an earlier run until "Normal" is picked.
+        ' Each choice sets both flags, so nothing of an earlier run's style is kept.
         Select Case ComboPaketYazıtipi.Text
             Case "Kalın"
                 Fbold = True
+                Fitalik = False
             Case "İtalik"
+                Fbold = False
                 Fitalik = True
             Case "Kalın-İtalik"
                 Fbold = True
