@@ -143,11 +143,11 @@ Partial Public Class Frm211SalonDagitim
                         ' The seat number comes from the column header, not from the column index.
                         YerNo = Val(.Columns(j + 6).HeaderText)
                         Colindex = j + 6
-                        ÖgrenciBul2()
                         ' Column 5 holds the room capacity and column 6 the number already seated.
                         MAX = Val(.Rows(S).Cells(5).Value)
                         DGT = Val(.Rows(S).Cells(6).Value)
                         If DGT >= MAX Then Continue For
+                        ÖgrenciBul2()
                         If Yerleşti = True Then
                             DGT += 1
                             Dagıtılan += 1
@@ -265,8 +265,8 @@ Partial Public Class Frm211SalonDagitim
                     GoTo 400
                 End If
             Else
-                ' Drawing an unselected student ends this search without placing anyone.
-                GoTo 200
+                ' An unselected student is not placed; another one is drawn.
+                GoTo 400
             End If
 120:    Loop While KlnÖgrSayısı > 0
 200:
@@ -384,7 +384,7 @@ yürü:
                         Exit For
                     End If
 
-                    If .Rows(S).Cells(j + 6).Value = "" Then
+                    If .Rows(S).Cells(j + 6).Value = "" And DGT < MAX Then
                         YerNo = Val(.Columns(j + 6).HeaderText)
                         ÖgrenciBul2()
                         If Yerleşti = True Then

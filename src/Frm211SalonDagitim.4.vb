@@ -130,7 +130,7 @@ bas:
         Exit Sub
 Atlandı:
 dön:
-        If DrsSıra > DersList.Rows.Count - 1 Then DrsSıra = 1
+        If DrsSıra > DersList.Rows.Count - 1 Then DrsSıra = 0
 
         DersList.Rows(DrsSıra).Selected = True
         RowindexDrs = DrsSıra
@@ -172,11 +172,11 @@ dön:
 bul:
                 DrsSıra += 1
                 If DersList.Rows.Count - 1 <= DrsSıra Then GoTo bas
-                If Val(DersList.Rows(RowindexDrs).Cells(8).Value) > 0 And DersList.Rows(RowindexDrs).Cells(1).Value = True Then
+                If Val(DersList.Rows(DrsSıra).Cells(8).Value) > 0 And DersList.Rows(DrsSıra).Cells(1).Value = True Then
                     GoTo bul
                 End If
-                If DersList.Rows(RowindexDrs).Cells(8).Value > 0 Then
-                    DersList.Rows(RowindexDrs).Cells(1).Value = True
+                If DersList.Rows(DrsSıra).Cells(8).Value > 0 Then
+                    DersList.Rows(DrsSıra).Cells(1).Value = True
                     GoTo dön
                 End If
 

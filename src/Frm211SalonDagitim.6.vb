@@ -437,9 +437,9 @@ HATA:
                 With DersList
                     For i = 0 To .Rows.Count - 1
                         If Val(.Rows(i).Cells(3).Value) = 0 Then
-                            ' The filter is only the course name, so every programme row for that
-                            ' course is removed, whatever its exam code.
-                            Myazisi = "delete from sınavprogramı where " &
+                            ' Only the course's programme rows of this exam code are removed; its
+                            ' rows under other exam codes stay.
+                            Myazisi = "delete from sınavprogramı where kod='" & Replace(SınavKodu, "'", "''") & "' and " &
                             "seviyeders='" & Replace(.Rows(i).Cells(2).Value & "", "'", "''") & "'"
                             rs0 = New ADODB.Recordset
                             rs0.Open(Myazisi, ConnA, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)

@@ -29,6 +29,7 @@ Partial Public Class Frm211SalonDagitim
                 DersDgtSayısı = 0
                 DgtKızÖgrSayısı = 0
                 DgtErkekÖgrSayısı = 0
+                .Rows(I).Cells(6).Value = 0 : .Rows(I).Cells(7).Value = 0 : .Rows(I).Cells(8).Value = DersÖgrSayısı
 
                 ' The distribution records for the exam are queried again for every course row, so
                 ' the work grows with rows times records.
@@ -40,9 +41,8 @@ Partial Public Class Frm211SalonDagitim
                 Else
                     rs.MoveFirst()
                     Do While (rs.EOF <> True)
-                        ' Cells 6 to 8 are written only when a record matches this course. A
-                        ' course with no seated students keeps the zeros set when the course list
-                        ' was loaded.
+                        ' Cells 6 to 8 start at none seated and the full course total above; each
+                        ' record that matches this course rewrites them.
                         If DgtDersAdı = rs!dersadı.Value Then
                             If TurkceYap(rs!ögrcinsiyet.Value & "") = TurkceYap("Kız") Then
                                 DgtKızÖgrSayısı = DgtKızÖgrSayısı + 1
@@ -312,14 +312,15 @@ Partial Public Class Frm211SalonDagitim
         On Error GoTo hata
         With TarihList
             If e.RowIndex < 0 Then Exit Sub
-            RowindexTrh = .CurrentCell.RowIndex
-            ' Column 1 is toggled by hand. Clicking any other cell selects that exam instead.
+            ' Column 1 is toggled by hand and leaves the selected exam as it is. Clicking any other
+            ' cell selects that exam instead.
             If e.ColumnIndex = 1 Then
                 .Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Not System.Convert.ToBoolean(.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
                 If System.Convert.ToBoolean(.Rows(e.RowIndex).Cells(e.ColumnIndex).EditedFormattedValue) = True Then
                 End If
                 BtnEnbTrue()
             Else
+                RowindexTrh = .CurrentCell.RowIndex
                 TarihSeçimi2()
                 EnbFalse()
                 ' All seating actions are disabled first and come back only when the selected exam

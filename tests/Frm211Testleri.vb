@@ -156,6 +156,24 @@ Public Class Frm211Testleri
                 End Sub)
     End Sub
 
+    ' 9-A now has five seats; seats 2, 3, 4 and 6 were saved when it had more: a full hall takes no one more.
+    <TestCase(False), TestCase(True)>
+    Public Sub DolanSalonaKapasitesindenFazlaÖğrenciOturmaz(dikey As Boolean)
+        Çalıştır(conn, "update Salonlar set kapasite='5' where salonadı='9-A'")
+        For Each s In {"201|9-B|9-Matematik|2", "202|9-B|9-Matematik|3", "301|10-A|10-Fizik|4", "302|10-A|10-Fizik|6"}
+            Dim b = s.Split("|"c)
+            YerEkle("sınavkodu", "1", "ögrno", b(0), "ögrsınıf", b(1), "dersadı", b(2), "salonadı", "9-A", "yerno", b(3))
+        Next
+        Ekranda(Sub(f)
+                    Yükle(f)
+                    İşaretle(f.SalonList, "9-A")
+                    f.OptYatayDikey1.Checked = dikey
+                    Tıkla(f, "BtnDagıtımaBasla")
+                    Dim oturan = f.ÖgrenciList.Rows.Cast(Of DataGridViewRow)().Count(Function(r) r.Cells(6).Value & "" = "9-A")
+                    Assert.AreEqual("5 5", oturan & " " & f.SalonList.Rows(0).Cells(6).Value)
+                End Sub)
+    End Sub
+
     <Test>
     Public Sub CinsiyetSeçenekleriKızlarıVeErkekleriAyırır()
         Ekranda(Sub(f)
@@ -339,6 +357,35 @@ Public Class Frm211Testleri
                 End Sub)
         Assert.AreEqual("", Yerler("1"))
         Assert.AreEqual("", Sınav("select tamam from PRGTarihler where kod='1'")(0)(0))
+    End Sub
+
+    <Test>
+    Public Sub BaşkaOturumİşaretlemekGösterilenOturumuDeğiştirmez()
+        Ekranda(Sub(f)
+                    Yükle(f)
+                    f.CBoxTümü.Checked = True
+                    Tıkla(f, "BtnDagıtımaBasla")
+                    ' session 2 ticked while session 1 is shown: saving again and deleting session 2 keep to session 1
+                    HücreyeTıkla(f.TarihList, 1, 1)
+                    Tıkla(f, "BtnKaydet")
+                    Assert.AreEqual(6, Sınav("select * from SınavDagıtım").Count)
+                    Tıkla(f, "BtnDagıtımSil")
+                    Assert.AreEqual("1 9-Matematik", f.LBLGösterilenSınavKodu.Text & " " & f.DersList.Rows(0).Cells(2).Value)
+                End Sub)
+    End Sub
+
+    <Test>
+    Public Sub ÖğrencisiOlmayanDersSilinirkenBaşkaSınavdakiProgramıKalır()
+        BaglanSinav(SınavDosyası)
+        For Each kod In {"1", "2"}
+            Ekle(ConnA, "SınavProgramı", "kod", kod, "sınıf", "11-A", "ders", "Biyoloji", "seviyeders", "11-Biyoloji")
+        Next
+        BaglanKapatSinav()
+        Ekle(conn, "Ögrencidersleri", "ögrsınıf", "11-A", "ögrno", "401", "ögrad", "Fatma Ak", "ögrcins", "Kız", "dersadı", "11-Biyoloji", "sınavkodu", "2")
+        ' session 1 is shown on opening: its course without students is deleted when asked
+        Ekranda(Sub(f) Assert.AreEqual(2, f.DersList.Rows.Count))
+        StringAssert.Contains("11-Biyoloji", Mesajlar(0))
+        Assert.AreEqual("2", String.Join(" ", Sınav("select kod from SınavProgramı where seviyeders='11-Biyoloji'").Select(Function(s) s(0))))
     End Sub
 
     <Test>
