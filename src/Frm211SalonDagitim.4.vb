@@ -288,7 +288,7 @@ bul:
 
         htmlText = "SIRA" ' <- ÖĞRENC SIRA NO
         cell = New PdfPCell(New Paragraph(htmlText.ToString, font3))
-        cell.VerticalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         cell.BackgroundColor = New iTextSharp.text.BaseColor(System.Drawing.Color.LightGreen)
         htmlTable.AddCell(cell)
 
@@ -300,7 +300,7 @@ bul:
 
         htmlText = "ÖĞR. NO" ' <- ÖĞRENC NO 
         cell = New PdfPCell(New Paragraph(htmlText.ToString, font3))
-        cell.VerticalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         cell.BackgroundColor = New iTextSharp.text.BaseColor(System.Drawing.Color.LightGreen)
         htmlTable.AddCell(cell)
 
@@ -331,7 +331,7 @@ bul:
                 If .Rows(Rowindex).Cells(6).Value = "" And .Rows(Rowindex).Cells(7).Value = "" Then
                     htmlText = sıra1 ' <- SIRA NO
                     cell = New PdfPCell(New Paragraph(htmlText.ToString, font4))
-                    cell.VerticalAlignment = Element.ALIGN_CENTER
+                    cell.VerticalAlignment = Element.ALIGN_MIDDLE
                     htmlTable.AddCell(cell)
 
                     htmlText = .Rows(Rowindex).Cells(2).Value & ""  ' <-  SINIF
@@ -341,7 +341,7 @@ bul:
 
                     htmlText = .Rows(Rowindex).Cells(3).Value & ""  ' <- ÖĞR NO
                     cell = New PdfPCell(New Paragraph(htmlText.ToString, font4))
-                    cell.VerticalAlignment = Element.ALIGN_CENTER
+                    cell.VerticalAlignment = Element.ALIGN_MIDDLE
                     htmlTable.AddCell(cell)
 
                     htmlText = .Rows(Rowindex).Cells(4).Value & ""  ' <- ÖĞR ADSOYAD
@@ -475,8 +475,7 @@ hata100:
         AynıSalonyer = ""
         ' Seat columns in SalonList start at column 7 and repeat every 4 columns, and the seat
         ' number is the column minus 6. Column 7 is seat 1, column 11 is seat 5, column 15 is seat
-        ' 9. YerSıra is set only here, so each student's search starts from the column where the
-        ' previous student's ended.
+        ' 9. Each student's search starts again from column 7 of the student's own room.
         YerSıra = 7
 
         Dim BULUNDUMu As Boolean
@@ -495,6 +494,7 @@ hata100:
 
             Do Until rs.EOF = True
                 BULUNDUMu = False
+                YerSıra = 7
                 AynıSalonsınıf = rs.Fields("Sınıf").Value & ""
 
                 AynıSalonno = rs.Fields("okulno").Value & ""

@@ -186,9 +186,9 @@ HATA:
         If SinavDosyaYolu = "" Then Exit Sub
         With ÖgrenciList
             rs = New ADODB.Recordset
-            ' Errors are ignored under On Error Resume Next, so the flag and grid cells below are
-            ' cleared even if this delete fails.
+            ' A failed delete is reported and leaves the flag and grid cells below as they are.
             rs.Open("delete from SınavDagıtım where sınavkodu='" & Replace(SınavKodu, "'", "''") & "'", ConnA, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            If Err.Number <> 0 Then Realhata(Err.Number, Err.Description) : Exit Sub
             rs = New ADODB.Recordset
             rs.Open("select * from PRGTarihler where kod='" & Replace(SınavKodu, "'", "''") & "'", ConnA, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.EOF And rs.BOF Then GoTo 200

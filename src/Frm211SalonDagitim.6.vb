@@ -52,7 +52,7 @@ Partial Public Class Frm211SalonDagitim
                             ÖgrenciList.Rows(i).Cells(6).Value = rs.Fields("salonadı").Value & ""
                             ÖgrenciList.Rows(i).Cells(7).Value = rs.Fields("yerno").Value & ""
                             ÖgrenciList.Rows(i).Cells(10).Value = rs.Fields("binakat").Value & ""
-                            ÖgrenciList.Rows(RowindexSln).Selected = True
+                            ÖgrenciList.Rows(i).Selected = True
 
                             DGT = DGT + 1
                             .Rows(RowindexSln).Cells(6).Value = DGT
