@@ -52,7 +52,7 @@ Partial Public Class Frm211SalonDagitim
                             ÖgrenciList.Rows(i).Cells(6).Value = rs.Fields("salonadı").Value & ""
                             ÖgrenciList.Rows(i).Cells(7).Value = rs.Fields("yerno").Value & ""
                             ÖgrenciList.Rows(i).Cells(10).Value = rs.Fields("binakat").Value & ""
-                            ÖgrenciList.Rows(RowindexSln).Selected = True
+                            ÖgrenciList.Rows(i).Selected = True
 
                             DGT = DGT + 1
                             .Rows(RowindexSln).Cells(6).Value = DGT
@@ -437,9 +437,9 @@ HATA:
                 With DersList
                     For i = 0 To .Rows.Count - 1
                         If Val(.Rows(i).Cells(3).Value) = 0 Then
-                            ' The filter is only the course name, so every programme row for that
-                            ' course is removed, whatever its exam code.
-                            Myazisi = "delete from sınavprogramı where " &
+                            ' Only the course's programme rows of this exam code are removed; its
+                            ' rows under other exam codes stay.
+                            Myazisi = "delete from sınavprogramı where kod='" & Replace(SınavKodu, "'", "''") & "' and " &
                             "seviyeders='" & Replace(.Rows(i).Cells(2).Value & "", "'", "''") & "'"
                             rs0 = New ADODB.Recordset
                             rs0.Open(Myazisi, ConnA, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
