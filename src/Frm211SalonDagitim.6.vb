@@ -439,10 +439,12 @@ HATA:
                         If Val(.Rows(i).Cells(3).Value) = 0 Then
                             ' Only the course's programme rows of this exam code are removed; its
                             ' rows under other exam codes stay.
-                            Myazisi = "delete from sınavprogramı where kod='" & Replace(SınavKodu, "'", "''") & "' and " &
+                            Myazisi = "delete from sınavprogramı where kod=? and " &
                             "seviyeders='" & Replace(.Rows(i).Cells(2).Value & "", "'", "''") & "'"
+                            Dim komut As New ADODB.Command With {.ActiveConnection = ConnA, .CommandText = Myazisi}
+                            komut.Parameters.Append(komut.CreateParameter("kod", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, 255, SınavKodu))
                             rs0 = New ADODB.Recordset
-                            rs0.Open(Myazisi, ConnA, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                            rs0.Open(komut, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                             ' Makes TarihSeçimi2 reload the courses so the deleted ones leave the
                             ' grid.
                             DersSilmeBool = True
