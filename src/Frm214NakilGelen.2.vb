@@ -142,8 +142,9 @@ Partial Public Class Frm214NakilGelen
                         .Rows(i).Cells(9).Value = rs1.Fields("sorugrup").Value & ""
                         ' An "x" stored as the question path is shown as an empty cell.
                         If .Rows(i).Cells(8).Value = "x" Then .Rows(i).Cells(8).Value = Nothing
-                        ' Lets the form repaint while a student with many courses is being filled.
-                        Application.DoEvents()
+                        ' Lets the form repaint while a student with many courses is being filled; no
+                        ' click or key is run meanwhile, so the grid and rs1 stay this student's.
+                        Me.Refresh()
                         rs1.MoveNext()
                     Loop
                 End If

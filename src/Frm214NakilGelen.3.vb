@@ -61,27 +61,10 @@ Partial Public Class Frm214NakilGelen
                 SnfSGün = .Rows(x).Cells(5).Value
                 SnfSSaat = .Rows(x).Cells(6).Value
 
-                'EN BAŞTA SINAVPROGRAMI TABLOSUNDAKİ ÖĞRENCİ SAYILARI GÜNCELLENECEK
                 SeviyeDers = SeviyeAl(SınıfAdı) & "-" & SnfDers
-                Dim sql As String = "select * from sınavprogramı where seviyeders='" & SqlMetin(SeviyeDers) & "'"
-                rs = New ADODB.Recordset : rs.Open(sql, ConnA, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-                ' EOF and BOF both true means the query returned no rows.
-                If rs.EOF = True And rs.BOF = True Then
-                    ''' KAYIT YOK
-                Else
-                    rs.MoveFirst()
-                    Do Until rs.EOF
-                        ' Val turns an empty or non-numeric count into 0 before adding one.
-                        rs("ögrsay").Value = Val(rs("ögrsay").Value) + 1 'ÖĞRENCİ SAYISINI 1 ARTIR
-                        rs.Update()
-                        rs.MoveNext()
-                    Loop
-                End If
-
-                rs.Close() : rs = Nothing
 
                 'DERSİ ÖĞRENCİ KAYDINA İŞLE
-                sql = "select * from ögrencidersleri where ögrno='" & SqlMetin(ÖgrNo) & "' and ögrad='" & SqlMetin(ÖgrAd) & "'"
+                Dim sql As String = "select * from ögrencidersleri where ögrno='" & SqlMetin(ÖgrNo) & "' and ögrad='" & SqlMetin(ÖgrAd) & "'"
                 rs = New ADODB.Recordset : rs.Open(sql, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If rs.EOF = True And rs.BOF = True Then
                     ''' KAYIT YOK
@@ -111,6 +94,23 @@ Partial Public Class Frm214NakilGelen
                 rs("sınavsaati").Value = SnfSSaat
 
                 rs.Update()
+                rs.Close() : rs = Nothing
+
+                'DERS EKLENİNCE SINAVPROGRAMI TABLOSUNDA BU SINIFIN ÖĞRENCİ SAYISI GÜNCELLENECEK
+                sql = "select * from sınavprogramı where seviyeders='" & SqlMetin(SeviyeDers) & "' and sınıf='" & SqlMetin(SınıfAdı) & "'"
+                rs = New ADODB.Recordset : rs.Open(sql, ConnA, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                ' EOF and BOF both true means the query returned no rows.
+                If rs.EOF = True And rs.BOF = True Then
+                    ''' KAYIT YOK
+                Else
+                    rs.MoveFirst()
+                    Do Until rs.EOF
+                        ' Val turns an empty or non-numeric count into 0 before adding one.
+                        rs("ögrsay").Value = Val(rs("ögrsay").Value) + 1 'ÖĞRENCİ SAYISINI 1 ARTIR
+                        rs.Update()
+                        rs.MoveNext()
+                    Loop
+                End If
 
 EventExit:
                 rs.Close() : rs = Nothing
@@ -383,6 +383,11 @@ Realhata:
         ' Blocks only when both are empty; either one filled is enough to continue.
         If SalonAdı = "" And YerNo = "" Then
             MsgBox("Salonadı ve yer no girilmemiş. Önce o girişleri tamamlayın...", 16, "UYARI")
+            Exit Sub
+        End If
+        ' The question file is merged below, so it must be chosen and still on disk.
+        If System.IO.File.Exists(TxtSoruYolu.Text) = False Then
+            MsgBox("Soru dosyası seçilmemiş ya da bulunamadı. Önce soru dosyasını açın...", 16, "UYARI")
             Exit Sub
         End If
 

@@ -66,6 +66,16 @@ Partial Public Class Frm214NakilGelen
                 rs1.Fields("girmedi").Value = ""
                 rs1.Update()
 
+                ' As on the insert path below, the student keeps one seat per exam: any other
+                ' placement of this student for this exam code is removed.
+                Dim EskiYer As New ADODB.Command
+                EskiYer.ActiveConnection = ConnA
+                EskiYer.CommandText = "delete from SınavDagıtım where ögrno=? and ögradısoyadı=? and sınavkodu=? and not (salonadı=? and yerno=?)"
+                For Each EskiDeğer As String In {ÖgrNo, ÖgrAd, SınavKodu, SalonAdı, YerNo}
+                    EskiYer.Parameters.Append(EskiYer.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, EskiDeğer))
+                Next
+                EskiYer.Execute()
+
                 With TLatananDersler
                     .Rows(RowindexATN).Cells(6).Value = SalonAdı
                     .Rows(RowindexATN).Cells(7).Value = YerNo

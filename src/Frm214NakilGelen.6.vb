@@ -116,6 +116,9 @@ Partial Public Class Frm214NakilGelen
                         cb.AddTemplate(page, 0, 0)
                     End If
                 End If
+                ' A page left without content (a back page past the question file's pages) is
+                ' kept all the same, so that each header stays on an odd page.
+                pdfyazar.PageEmpty = False
 70:             pdfDoc.NewPage()
             Next ab
 100:

@@ -202,7 +202,27 @@ Public Class Frm214Testleri
     End Sub
 
     <Test>
-    Public Sub DersAtaHayırdaDokunmazEvetteSınıfınDersleriniVerirVeÖgrenciSayısınıArtırır()
+    Public Sub ÖgrencininSalonlarıDolarkenSınıfDeğişinceÇökmezYeniSınıfGörünür()
+        Dim ekrandaki As String = ""
+        Aç(Sub(f)
+               ' the user picks another class as soon as the screen takes a click or key
+               Dim zamanlayıcı As New Timer With {.Interval = 1}
+               AddHandler zamanlayıcı.Tick, Sub()
+                                                zamanlayıcı.Stop()
+                                                f.ComboSınıf.SelectedIndex = 1
+                                            End Sub
+               zamanlayıcı.Start()
+               Threading.Thread.Sleep(50)
+               HücreTıkla(f.TLögrenciler, 1)
+               ekrandaki = String.Join("|", f.TxtSınıf.Text, f.TxtAdSoyad.Text, f.TLatananDersler.Rows.Count)
+           End Sub)
+        Assert.AreEqual("10-B|Zeynep Şahin|0", ekrandaki)
+    End Sub
+
+    <Test>
+    Public Sub DersAtaHayırdaDokunmazEvetteSınıfınDersleriniVerirVeYalnızBuSınıfınSayısınıBirKezArtırır()
+        ' 9-B takes the same level course in its own row
+        Ekle(sınav, "SınavProgramı", "kod", "F1", "sınıf", "9-B", "seviyeders", "9-Fizik", "ögrsay", "4")
         Dim hayırdanSonra As Integer, dersler As List(Of String) = Nothing, sayı As String = ""
         Aç(Sub(f)
                HücreTıkla(f.TLögrenciler, 2)
@@ -211,6 +231,7 @@ Public Class Frm214Testleri
                hayırdanSonra = Satırlar(conn, "select * from Ögrencidersleri where ögrno='103'").Count
                MesajlaraYanıt(DialogResult.Yes)
                Tıkla(f, "BtnDersAta")
+               Tıkla(f, "BtnDersAta")
                dersler = Hücreler(f.TLatananDersler, 1, 5)
                sayı = f.TLögrenciler.Rows(2).Cells(6).Value & ""
            End Sub)
@@ -218,7 +239,7 @@ Public Class Frm214Testleri
         StringAssert.StartsWith("ONAY: Sınıfa atanan dersler öğrenciye kaydedilecek.", Mesajlar(0))
         CollectionAssert.AreEqual({"9-Fizik|F1|12.01.2027|Salı|09:00|9-A|Can Demir|Erkek", "9-Kimya|K1|13.01.2027|Çarşamba|10:00|9-A|Can Demir|Erkek"},
                                   Satırlar(conn, "select dersadı, sınavkodu, sınavtarihi, sınavgünü, sınavsaati, ögrsınıf, ögrad, ögrcins from Ögrencidersleri where ögrno='103' order by dersadı").Select(Function(r) String.Join("|", r)))
-        CollectionAssert.AreEqual({"F1|3", "K1|3", "T1|1"}, Satırlar(sınav, "select kod, ögrsay from SınavProgramı order by kod").Select(Function(r) String.Join("|", r)))
+        CollectionAssert.AreEqual({"F1|9-A|3", "F1|9-B|4", "K1|9-A|3", "T1|10-B|1"}, Satırlar(sınav, "select kod, sınıf, ögrsay from SınavProgramı order by kod, sınıf").Select(Function(r) String.Join("|", r)))
         CollectionAssert.AreEqual({"9-Fizik|F1|12.01.2027|Salı|09:00", "9-Kimya|K1|13.01.2027|Çarşamba|10:00"}, dersler)
         Assert.AreEqual("2", sayı)
     End Sub
@@ -273,7 +294,7 @@ Public Class Frm214Testleri
     End Sub
 
     <Test>
-    Public Sub DoluYerdeEvetÖncekiÖgrencininKaydınıBuÖgrenciyleDeğiştirir()
+    Public Sub DoluYerdeEvetÖncekiÖgrencininKaydınıBuÖgrenciyleDeğiştirirVeEskiYeriniSiler()
         Aç(Sub(f)
                HücreTıkla(f.TLögrenciler, 1)
                HücreTıkla(f.TLatananDersler, 1)
@@ -285,6 +306,7 @@ Public Class Frm214Testleri
         StringAssert.StartsWith("BİLGİ: Değiştirildi.", Mesajlar(1))
         CollectionAssert.AreEqual({"9-Fizik|A1|Ana Bina-1|1|9-A|Ali Yılmaz|||F1"}, Yerleri("101"))
         CollectionAssert.AreEqual({"102|Ayşe Kaya|Kız|9-İNGİLİZCE|9-Kimya"}, Satırlar(sınav, "select ögrno, ögradısoyadı, ögrcinsiyet, ögryabancıdil, dersadı from SınavDagıtım where sınavkodu='K1' and salonadı='A1' and yerno='1'").Select(Function(r) String.Join("|", r)))
+        CollectionAssert.AreEqual({"9-Fizik|A1|Ana Bina-1|2|9-A|Ayşe Kaya|||F1", "9-Kimya|A1|Ana Bina-1|1|9-A|Ayşe Kaya|Kız|9-İNGİLİZCE|K1"}, Yerleri("102"))
     End Sub
 
     <Test>
@@ -367,6 +389,21 @@ Public Class Frm214Testleri
     End Sub
 
     <Test>
+    Public Sub SoruKaydetSoruDosyasıSeçilmedenUyarırVeBirŞeyYazmaz()
+        Dim imleç As Cursor = Nothing
+        Aç(Sub(f)
+               HücreTıkla(f.TLatananDersler, 1)
+               f.TabControl1.SelectedIndex = 1
+               Tıkla(f, "BtnSoruKaydet")
+               imleç = f.Cursor
+           End Sub)
+        StringAssert.StartsWith("UYARI: Soru dosyası seçilmemiş", Mesajlar(0))
+        Assert.AreEqual(Cursors.Default, imleç)
+        Assert.AreEqual("x", Değer(sınav, "select soruyolu1 from SınavDagıtım where ögrno='101' and dersadı='9-Kimya'"))
+        Assert.IsFalse(IO.Directory.Exists(IO.Path.Combine(Klasör, "sorular")))
+    End Sub
+
+    <Test>
     Public Sub YazdırÖgrencininDemoDamgalıSınavProgramınıYazarVeAçar()
         Aç(Sub(f)
                f.RTB01.Text = "Sınava kimlik kartınızla gelin."
@@ -400,7 +437,7 @@ Public Class Frm214Testleri
     End Sub
 
     <Test>
-    Public Sub SoruYazdırBaşlıklıKitapçığıYazarVeAçarKapatEkranıKapatır()
+    Public Sub SoruYazdırBaşlıklıKitapçığıArkaSayfasıylaYazarVeAçarKapatEkranıKapatır()
         Dim açık As Boolean = True
         Aç(Sub(f)
                f.TabControl1.SelectedIndex = 1
@@ -411,7 +448,8 @@ Public Class Frm214Testleri
         Dim pdf = IO.Path.Combine(Klasör, "Sorular_101-Ali Yılmaz-9-Fizik0.pdf")
         Assert.AreEqual(pdf, AçılanPdf())
         Dim metin = Araç("pdftotext", "-layout """ & pdf & """ -")
-        ' the header block heads every odd page
+        ' the header block heads every odd page; the 3-page booklet gets its blank 4th page
+        Assert.AreEqual(4, New iTextSharp.text.pdf.PdfReader(pdf).NumberOfPages)
         Assert.AreEqual(2, System.Text.RegularExpressions.Regex.Matches(metin, "SINAV SALONU: +A1-Ana Bina-1").Count)
         For Each parça In {"YER NO:", "ADI SOYADI:", "Ali Yılmaz", "DERS ADI:", "9-Fizik", "9-A - 101", "12.01.2027 / 09:00", "F1 / A", "SORU 1", "SORU 3"}
             StringAssert.Contains(parça, metin)
