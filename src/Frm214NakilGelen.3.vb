@@ -276,6 +276,7 @@ EventExit:
         dosyaokuyucu = New System.IO.FileStream(PDFyolu, IO.FileMode.Open, IO.FileAccess.Read)
         aktarici = New System.IO.StreamReader(dosyaokuyucu)
         Dim icerik As String = aktarici.ReadToEnd
+        aktarici.Close()
 
         ' Counts page objects. The [^s] keeps the "/Type /Pages" tree nodes out, so "/Type/Page\n"
         ' counts but "/Type /Pages" does not.
@@ -284,6 +285,7 @@ EventExit:
         LBLsayfaSayisi.Text = ustakla.Count.ToString
         Exit Sub
 Realhata:
+        If dosyaokuyucu IsNot Nothing Then dosyaokuyucu.Close()
         Realhata(Err.Number, Err.Description)
 
     End Sub
@@ -348,6 +350,7 @@ Realhata:
                     dosyaokuyucu = New System.IO.FileStream(TxtSoruYolu.Text, IO.FileMode.Open, IO.FileAccess.Read)
                     aktarici = New System.IO.StreamReader(dosyaokuyucu)
                     Dim icerik As String = aktarici.ReadToEnd
+                    aktarici.Close()
 
                     Dim usakla As New System.Text.RegularExpressions.Regex("/Type\s*/Page[^s]")
                     Dim ustakla As System.Text.RegularExpressions.MatchCollection = usakla.Matches(icerik)
@@ -594,6 +597,7 @@ DosyaYokDene:
 
         ' Closing the document writes the PDF out and closes HedefStream with it.
         Belge.Close()
+        PDFOku.Close()
         Basarili = True
 
     End Sub

@@ -77,7 +77,7 @@ Partial Public Class Frm214NakilGelen
                 EskiYer.Execute()
 
                 With TLatananDersler
-                    .Rows(RowindexATN).Cells(6).Value = SalonAdı
+                    .Rows(RowindexATN).Cells(6).Value = SalonAdı & "-" & BinaKat
                     .Rows(RowindexATN).Cells(7).Value = YerNo
                 End With
                 MsgBox("Değiştirildi.", MsgBoxStyle.Information, "BİLGİ")

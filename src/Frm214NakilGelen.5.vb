@@ -19,7 +19,8 @@ Partial Public Class Frm214NakilGelen
         Dim drs_say As Integer = TLatananDersler.Rows.Count
         Dim col_say As Integer = TLatananDersler.Columns.Count
         Dim pdfdoc As New Document(iTextSharp.text.PageSize.A4, 20, 20, 20, 20)
-        PdfWriter.GetInstance(pdfdoc, New FileStream(Dosyaadi.ToString(), FileMode.OpenOrCreate))
+        Dim pdfakış As New FileStream(Dosyaadi.ToString(), FileMode.OpenOrCreate)
+        PdfWriter.GetInstance(pdfdoc, pdfakış)
         Dim Pdftable As New PdfPTable(4)
         Pdftable.WidthPercentage = 100
         Pdftable.SpacingBefore = 5
@@ -99,7 +100,7 @@ Partial Public Class Frm214NakilGelen
         Else
             cell = New PdfPCell(New Phrase("", font1))
             cell.HorizontalAlignment = Element.ALIGN_LEFT
-            cell.Rowspan = 6
+            cell.Rowspan = 4
             tablo.AddCell(cell)
         End If
         cell = New PdfPCell(New Phrase("Öğretim Yılı:", font3))
@@ -244,14 +245,14 @@ Partial Public Class Frm214NakilGelen
                                       DüzenAdSoyad & vbCrLf & DüzenÜnvan, font3))
         cell.MinimumHeight = RowHeight3
         cell.HorizontalAlignment = Element.ALIGN_CENTER
-        cell.VerticalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         cell.Border = 0
         tablo3.AddCell(cell)
         '-------------------------
         cell = New PdfPCell(New Phrase("....../....../20......" & vbCrLf & "UYGUNDUR" & vbCrLf & Müdür & vbCrLf & "Okul Müdürü", font3))
         cell.MinimumHeight = RowHeight3
         cell.HorizontalAlignment = Element.ALIGN_CENTER
-        cell.VerticalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         cell.Border = 0
         tablo3.AddCell(cell)
         pdfdoc.Add(tablo3)
@@ -330,6 +331,8 @@ Partial Public Class Frm214NakilGelen
 
         Exit Sub
 hata:
+        ' The file is released, so that a later print can delete and write it again.
+        If pdfakış IsNot Nothing Then pdfakış.Close()
         ' Error 57 is reported as the PDF being held open by another program. Every other error
         ' goes to Realhata. Any step left unfinished when the error occurs is not resumed.
         If Err.Number = 57 Then

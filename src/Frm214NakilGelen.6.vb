@@ -123,6 +123,7 @@ Partial Public Class Frm214NakilGelen
             Next ab
 100:
 150:        pdfDoc.Close()
+            If reader1 IsNot Nothing Then reader1.Close()
             pdftamam = True
             ' The file is opened only after Close, because until then it is incomplete on disk.
             PdfRaporGöster(PDFyol)
