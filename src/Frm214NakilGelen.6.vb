@@ -116,10 +116,14 @@ Partial Public Class Frm214NakilGelen
                         cb.AddTemplate(page, 0, 0)
                     End If
                 End If
+                ' A page left without content (a back page past the question file's pages) is
+                ' kept all the same, so that each header stays on an odd page.
+                pdfyazar.PageEmpty = False
 70:             pdfDoc.NewPage()
             Next ab
 100:
 150:        pdfDoc.Close()
+            If reader1 IsNot Nothing Then reader1.Close()
             pdftamam = True
             ' The file is opened only after Close, because until then it is incomplete on disk.
             PdfRaporGöster(PDFyol)
