@@ -97,8 +97,10 @@ Partial Public Class Frm214NakilGelen
                 rs.Close() : rs = Nothing
 
                 'DERS EKLENİNCE SINAVPROGRAMI TABLOSUNDA BU SINIFIN ÖĞRENCİ SAYISI GÜNCELLENECEK
-                sql = "select * from sınavprogramı where seviyeders='" & SqlMetin(SeviyeDers) & "' and sınıf='" & SqlMetin(SınıfAdı) & "'"
-                rs = New ADODB.Recordset : rs.Open(sql, ConnA, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                sql = "select * from sınavprogramı where seviyeders='" & SqlMetin(SeviyeDers) & "' and sınıf=?"
+                Dim SınıfKomut As New ADODB.Command With {.ActiveConnection = ConnA, .CommandText = sql}
+                SınıfKomut.Parameters.Append(SınıfKomut.CreateParameter("sınıf", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, SınıfAdı))
+                rs = New ADODB.Recordset : rs.Open(SınıfKomut, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ' EOF and BOF both true means the query returned no rows.
                 If rs.EOF = True And rs.BOF = True Then
                     ''' KAYIT YOK
