@@ -27,8 +27,9 @@ Public Class AutoMessage
         Media.SystemSounds.Beep.Play()
     End Sub
     Private Sub AutoMessage_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
-        ' DoEvents lets the ring repaint between steps, and each step waits 5 ms, so each unit of
-        ' xSayac keeps the message up for about 1.5 seconds. The form closes itself on the final step.
+        ' DoEvents lets the ring repaint between steps, and each step waits at least 5 ms, so each
+        ' unit of xSayac keeps the message up for 1.5 seconds or more. The form closes itself on the
+        ' final step.
         For i = 0 To Sayac
             CircleBar1.Value = i
             Application.DoEvents()
