@@ -108,7 +108,7 @@ Partial Public Class Frm214NakilGelen
                     rs.MoveFirst()
                     Do Until rs.EOF
                         ' Val turns an empty or non-numeric count into 0 before adding one.
-                        rs("ögrsay").Value = Val(rs("ögrsay").Value) + 1 'ÖĞRENCİ SAYISINI 1 ARTIR
+                        rs("ögrsay").Value = Val(rs("ögrsay").Value & "") + 1 'ÖĞRENCİ SAYISINI 1 ARTIR
                         rs.Update()
                         rs.MoveNext()
                     Loop
@@ -213,7 +213,7 @@ EventExit:
 
             rs.MoveFirst()
             Do Until rs.EOF
-                rs("ögrsay").Value = Val(rs("ögrsay").Value) - 1 'ÖĞRENCİ SAYISINI 1 AZALT
+                rs("ögrsay").Value = Val(rs("ögrsay").Value & "") - 1 'ÖĞRENCİ SAYISINI 1 AZALT
                 rs.Update()
                 rs.MoveNext()
             Loop

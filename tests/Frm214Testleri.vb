@@ -223,6 +223,8 @@ Public Class Frm214Testleri
     Public Sub DersAtaHayırdaDokunmazEvetteSınıfınDersleriniVerirVeYalnızBuSınıfınSayısınıBirKezArtırır()
         ' 9-B takes the same level course in its own row
         Ekle(sınav, "SınavProgramı", "kod", "F1", "sınıf", "9-B", "seviyeders", "9-Fizik", "ögrsay", "4")
+        ' a programme row with no count yet starts from none
+        Çalıştır(sınav, "update SınavProgramı set ögrsay=null where kod='K1'")
         Dim hayırdanSonra As Integer, dersler As List(Of String) = Nothing, sayı As String = ""
         Aç(Sub(f)
                HücreTıkla(f.TLögrenciler, 2)
@@ -239,7 +241,7 @@ Public Class Frm214Testleri
         StringAssert.StartsWith("ONAY: Sınıfa atanan dersler öğrenciye kaydedilecek.", Mesajlar(0))
         CollectionAssert.AreEqual({"9-Fizik|F1|12.01.2027|Salı|09:00|9-A|Can Demir|Erkek", "9-Kimya|K1|13.01.2027|Çarşamba|10:00|9-A|Can Demir|Erkek"},
                                   Satırlar(conn, "select dersadı, sınavkodu, sınavtarihi, sınavgünü, sınavsaati, ögrsınıf, ögrad, ögrcins from Ögrencidersleri where ögrno='103' order by dersadı").Select(Function(r) String.Join("|", r)))
-        CollectionAssert.AreEqual({"F1|9-A|3", "F1|9-B|4", "K1|9-A|3", "T1|10-B|1"}, Satırlar(sınav, "select kod, sınıf, ögrsay from SınavProgramı order by kod, sınıf").Select(Function(r) String.Join("|", r)))
+        CollectionAssert.AreEqual({"F1|9-A|3", "F1|9-B|4", "K1|9-A|1", "T1|10-B|1"}, Satırlar(sınav, "select kod, sınıf, ögrsay from SınavProgramı order by kod, sınıf").Select(Function(r) String.Join("|", r)))
         CollectionAssert.AreEqual({"9-Fizik|F1|12.01.2027|Salı|09:00", "9-Kimya|K1|13.01.2027|Çarşamba|10:00"}, dersler)
         Assert.AreEqual("2", sayı)
     End Sub
