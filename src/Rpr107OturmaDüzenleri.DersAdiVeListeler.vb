@@ -3,7 +3,6 @@ Imports iTextSharp.text.pdf
 Imports iTextSharp.text.html
 Imports System.IO
 Partial Public Class Rpr107OturmaDüzenleri
-    Inherits System.Windows.Forms.Form
 
     Public Sub PdfDersAdi()
         KurumBilgileriYükleme()

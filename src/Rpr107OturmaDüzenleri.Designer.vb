@@ -55,7 +55,7 @@ Partial Class Rpr107OturmaDüzenleri
     Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
     Friend WithEvents RBtnDikey As System.Windows.Forms.RadioButton
     Friend WithEvents RBtnYatay As System.Windows.Forms.RadioButton
-    Friend WithEvents ımageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
     Friend WithEvents CboxTümüSalon As System.Windows.Forms.CheckBox
     Friend WithEvents ÖgrenciList As System.Windows.Forms.DataGridView
     Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -142,7 +142,7 @@ Partial Class Rpr107OturmaDüzenleri
         Me.Label5 = New System.Windows.Forms.Label()
         Me.CByoklama = New System.Windows.Forms.CheckBox()
         Me.CBoxBEP = New System.Windows.Forms.CheckBox()
-        Me.ımageList1 = New System.Windows.Forms.ImageList(Me.components)
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
         Me.GroupBox1.SuspendLayout()
         CType(Me.GrdTarih, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox2.SuspendLayout()
@@ -871,11 +871,11 @@ Partial Class Rpr107OturmaDüzenleri
         Me.CBoxBEP.Text = "BEP'li öğrencileri renklendir"
         Me.CBoxBEP.UseVisualStyleBackColor = True
         '
-        'ımageList1
+        'ImageList1
         '
-        Me.ımageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth8Bit
-        Me.ımageList1.ImageSize = New System.Drawing.Size(16, 16)
-        Me.ımageList1.TransparentColor = System.Drawing.Color.Transparent
+        Me.ImageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth8Bit
+        Me.ImageList1.ImageSize = New System.Drawing.Size(16, 16)
+        Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
         '
         'Rpr107OturmaDüzenleri
         '

@@ -2,7 +2,6 @@ Imports iTextSharp.text.pdf
 Imports iTextSharp.text
 
 Partial Public Class Rpr107OturmaDüzenleri
-    Inherits System.Windows.Forms.Form
 
 #Region "Sabit ve Değişkenler"
 

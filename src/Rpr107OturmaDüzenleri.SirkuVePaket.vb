@@ -12,7 +12,6 @@ Imports System.Data.SqlClient
 Imports Microsoft.Win32
 
 Partial Public Class Rpr107OturmaDüzenleri
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' The signature-list header also relies on pdfDoc being open and the font fields being set.

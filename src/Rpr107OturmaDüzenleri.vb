@@ -5,7 +5,6 @@ Imports iTextSharp.text
 Imports iTextSharp.text.pdf
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Rpr107OturmaDüzenleri
-    Inherits System.Windows.Forms.Form
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
