@@ -15,7 +15,6 @@ Partial Public Class Rpr107OturmaDüzenleri
 ' moves on to the next name. The names run sinavpaketkapagi_<code>0.pdf, then ...1.pdf, and so on,
 ' until a name is free or deletable.
 LblYeniDenme:
-5:
         dosyakayityolu = Application.StartupPath & "\" & PdfDosya & Dsylkyeri & ".pdf"
 
         Try
@@ -44,7 +43,6 @@ LblYeniDenme:
 
 
         If Not pdfDoc.IsOpen() Then pdfDoc.Open()
-        Dim Sıra As Integer = 1, SNo As Integer = 1
         ' PaketVerileri must run before the table is built, because SütunSayısı, SatırSayısı,
         ' Fbold and Fitalik are read from here on.
         PaketVerileri()
@@ -87,7 +85,6 @@ LblYeniDenme:
         With DerslerList
             DrsSayi = .Rows.Count
             Do
-10:
                 If DrsSayi Mod SütunSayısı = 0 Then Exit Do
                 DrsSayi += 1
             Loop
@@ -115,7 +112,6 @@ LblYeniDenme:
             Next
         End With
 
-50:
         pdfDoc.Add(pdfTable)
         pdfDoc.Close()
 
@@ -178,7 +174,6 @@ LblYeniDenme:
             PdfRaporGöster(dosyakayityolu)
         End If
 
-100:
     End Sub
 
 
@@ -286,11 +281,10 @@ Hatava:
     Public Sub DersYükle2()
         If SinavDosyaYolu = "" Then Exit Sub
         Dim row As String()
-        Dim DRW As DataGridView, DeğerS, knt, knn As Integer
+        Dim DRW As DataGridView, DeğerS, knt As Integer
         Dim vars As Boolean
         DRW = DerslerList
         DRW.Rows.Clear()
-        knn = 0
         knt = 0
 
         DeğerS = 1
@@ -300,9 +294,7 @@ Hatava:
         rs.MoveFirst()
         Do While Not rs.EOF
             DersAdı = rs.Fields("dersadı").Value & ""
-            knn = 0
             knt = 0
-            knn = knn + 1
             vars = False
             With DRW
                 For i = 0 To .Rows.Count - 1

@@ -292,7 +292,7 @@ Partial Public Class Rpr107OturmaDüzenleri
         If rs0.EOF And rs0.BOF Then
             Dim str As String = SalonAdı & " - OTURMA DÜZENİ OLUŞTURULMAMIŞ..." & vbCrLf & vbCrLf
             str = str & "Girişler / Oturma Düzenleri   bölümünden oturma düzenini oluşturun."
-            MsgBox(str, 16, "UYARI")
+            MsgBox(str, MsgBoxStyle.Critical, "UYARI")
         Else
             rs0.MoveFirst()
             While (Not (rs0.EOF))

@@ -239,7 +239,6 @@ Partial Public Class Rpr107OturmaDüzenleri
 ' the next name is tried. Code 123 gives sinavpaketkapagi_1230.pdf, then
 ' sinavpaketkapagi_1231.pdf.
 TekrarYaz:
-        Dim hata As Integer = 5
         dosyakayityolu = Application.StartupPath & "\" & PdfDosya & TekrarArtır & ".pdf"
         Try
             If IO.File.Exists(dosyakayityolu) Then
@@ -273,9 +272,6 @@ TekrarYaz:
         If pdfDoc.IsOpen() = False Then
             pdfDoc.Open()
         End If
-
-        Dim EtSay As Integer = 1
-        Dim KasadSay As Integer = 1
 
         Call PaketVerileri()
 
@@ -394,7 +390,6 @@ TekrarYaz:
                     End If
                 End If
 
-                hata = 50
             Next
 
         End With
@@ -471,7 +466,6 @@ TekrarYaz:
             PdfRaporGöster(dosyakayityolu)
         End If
 
-        hata = 100
         Exit Sub
     End Sub
 
