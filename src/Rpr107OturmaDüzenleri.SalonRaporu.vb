@@ -29,42 +29,40 @@ Partial Public Class Rpr107OturmaDüzenleri
         Yazi = "SALON YOKLAMA LİSTESİ"
         cell = New PdfPCell(New Phrase(Yazi, Font7b))
         cell.Colspan = 5
-        cell.HorizontalAlignment = 1
-        ' 5 is iText's vertical middle alignment and 1 is horizontal centre. Elsewhere 0 means
-        ' left.
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         cell.BackgroundColor = New BaseColor(System.Drawing.Color.Yellow)
         Tablo.AddCell(cell)
 
         Yazi = "SIRA"
         cell = New PdfPCell(New Phrase(Yazi, Font7))
-        cell.HorizontalAlignment = 1
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         cell.BackgroundColor = New BaseColor(System.Drawing.Color.Yellow)
         Tablo.AddCell(cell)
         Yazi = "AD SOYAD"
         cell = New PdfPCell(New Phrase(Yazi, Font7))
-        cell.HorizontalAlignment = 1
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         cell.BackgroundColor = New BaseColor(System.Drawing.Color.Yellow)
         Tablo.AddCell(cell)
         Yazi = "NO"
         cell = New PdfPCell(New Phrase(Yazi, Font7))
-        cell.HorizontalAlignment = 1
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         cell.BackgroundColor = New BaseColor(System.Drawing.Color.Yellow)
         Tablo.AddCell(cell)
         Yazi = "SINIF"
         cell = New PdfPCell(New Phrase(Yazi, Font7))
-        cell.HorizontalAlignment = 1
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         cell.BackgroundColor = New BaseColor(System.Drawing.Color.Yellow)
         Tablo.AddCell(cell)
         Yazi = "İMZA"
         cell = New PdfPCell(New Phrase(Yazi, Font7))
-        cell.HorizontalAlignment = 1
-        cell.VerticalAlignment = 5
-        cell.HorizontalAlignment = 1
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
         cell.BackgroundColor = New BaseColor(System.Drawing.Color.Yellow)
         Tablo.AddCell(cell)
 
@@ -94,29 +92,29 @@ Partial Public Class Rpr107OturmaDüzenleri
         Yazi = "(*) BEP' li öğrenci."
         cell = New PdfPCell(New Phrase(Yazi, font5))
         cell.Colspan = 5
-        cell.Border = 0
-        cell.HorizontalAlignment = 0
+        cell.Border = Rectangle.NO_BORDER
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
         Tablo.AddCell(cell)
 
         Yazi = "NOT: Öğrenci sınava katılmamış ise karşısına -GİRMEDİ- yazınız."
         cell = New PdfPCell(New Phrase(Yazi, Font7b))
         cell.Colspan = 5
-        cell.Border = 0
-        cell.HorizontalAlignment = 0
+        cell.Border = Rectangle.NO_BORDER
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
         Tablo.AddCell(cell)
 
         Yazi = "Yoklama listesine göre ..... (.........) öğrenci sınava katılmamıştır."
         cell = New PdfPCell(New Phrase(Yazi, font5))
         cell.Colspan = 5
-        cell.Border = 0
-        cell.HorizontalAlignment = 0
+        cell.Border = Rectangle.NO_BORDER
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
         Tablo.AddCell(cell)
 
         Yazi = "Görevli gözetmen imza : .................."
         cell = New PdfPCell(New Phrase(Yazi, font5))
         cell.Colspan = 5
-        cell.Border = 0
-        cell.HorizontalAlignment = 1
+        cell.Border = Rectangle.NO_BORDER
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
         Tablo.AddCell(cell)
 
         pdfDoc.Add(Tablo)
@@ -139,24 +137,24 @@ Partial Public Class Rpr107OturmaDüzenleri
         Yazi = "SINAV YAPILACAK DERSLER VE ÖĞRENCİ SAYILARI"
         cell = New PdfPCell(New Phrase(Yazi, Font7b))
         cell.Colspan = 3
-        cell.HorizontalAlignment = 1
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         cell.BackgroundColor = New BaseColor(System.Drawing.Color.LightGreen)
         Tablo.AddCell(cell)
 
         Yazi = "SIRA"
         cell = New PdfPCell(New Phrase(Yazi, Font7))
-        cell.HorizontalAlignment = 1
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
         cell.BackgroundColor = New BaseColor(System.Drawing.Color.LightGreen)
         Tablo.AddCell(cell)
         Yazi = "DERS"
         cell = New PdfPCell(New Phrase(Yazi, Font7))
-        cell.HorizontalAlignment = 1
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
         cell.BackgroundColor = New BaseColor(System.Drawing.Color.LightGreen)
         Tablo.AddCell(cell)
         Yazi = "ÖS"
         cell = New PdfPCell(New Phrase(Yazi, Font7))
-        cell.HorizontalAlignment = 1
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
         cell.BackgroundColor = New BaseColor(System.Drawing.Color.LightGreen)
         Tablo.AddCell(cell)
 
@@ -168,7 +166,7 @@ Partial Public Class Rpr107OturmaDüzenleri
                 For j = 0 To (.Columns.Count - 1)
                     Yazi = .Rows(i).Cells(j).Value
                     cell = New PdfPCell(New Phrase(Yazi, Font7))
-                    cell.HorizontalAlignment = 0
+                    cell.HorizontalAlignment = Element.ALIGN_LEFT
                     Tablo.AddCell(cell)
                 Next
             Next
@@ -198,15 +196,15 @@ Partial Public Class Rpr107OturmaDüzenleri
         Yazi = Başlık & vbNewLine & vbNewLine & ÖgretimYılı & " ÖĞRETİM YILI " & Dönem & " " & OrtakSınavAdı
         cell = New PdfPCell(New Phrase(Yazi, Font7b))
         cell.Rowspan = 4
-        cell.HorizontalAlignment = 1
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         Tablo.AddCell(cell)
 
         Yazi = "SALON OTURMA DÜZENİ"
         cell = New PdfPCell(New Phrase(Yazi, Font16))
         cell.Rowspan = 4
-        cell.HorizontalAlignment = 1
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         Tablo.AddCell(cell)
 
         ' Cell order sets the layout. Both title cells span four rows, so each following pair
@@ -222,47 +220,47 @@ Partial Public Class Rpr107OturmaDüzenleri
 
         Yazi = "SALON"
         cell = New PdfPCell(New Phrase(Yazi, Font8b))
-        cell.HorizontalAlignment = 1
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         cell.BackgroundColor = New BaseColor(System.Drawing.Color.LightBlue)
         Tablo.AddCell(cell)
 
         Yazi = "SINAV TARİHİ: "
         cell = New PdfPCell(New Phrase(Yazi, Font7))
         cell.MinimumHeight = YüksekSatır
-        cell.VerticalAlignment = 5
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         Tablo.AddCell(cell)
         Yazi = SınavTarihi & " " & SınavGünü
         cell = New PdfPCell(New Phrase(Yazi, Font7b))
-        cell.VerticalAlignment = 5
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         Tablo.AddCell(cell)
 
         Yazi = SalonAdı
         cell = New PdfPCell(New Phrase(Yazi, Font14b))
-        cell.HorizontalAlignment = 1
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         cell.Rowspan = 3
         cell.BackgroundColor = New BaseColor(System.Drawing.Color.LightBlue)
         Tablo.AddCell(cell)
 
         Yazi = "SINAV SAATİ: "
         cell = New PdfPCell(New Phrase(Yazi, Font7))
-        cell.VerticalAlignment = 5
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         cell.MinimumHeight = YüksekSatır
         Tablo.AddCell(cell)
         Yazi = SınavSaati
         cell = New PdfPCell(New Phrase(Yazi, Font7b))
-        cell.VerticalAlignment = 5
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         Tablo.AddCell(cell)
 
         Yazi = "SINAV KODU: "
         cell = New PdfPCell(New Phrase(Yazi, Font7))
         cell.MinimumHeight = YüksekSatır
-        cell.VerticalAlignment = 5
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         Tablo.AddCell(cell)
         Yazi = SınavKodu
         cell = New PdfPCell(New Phrase(Yazi, Font7b))
-        cell.VerticalAlignment = 5
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         Tablo.AddCell(cell)
 
         pdfDoc.Add(Tablo)
@@ -539,7 +537,7 @@ TekrarYaz:
             Plan.SpacingBefore = 5
             Dim cell As New PdfPCell(New Phrase(Trim("KÜRSÜ " & Kürsü), Font8b))
             cell.Colspan = GrupSayısı
-            cell.HorizontalAlignment = 1
+            cell.HorizontalAlignment = Element.ALIGN_CENTER
             cell.MinimumHeight = 20
             cell.BackgroundColor = New BaseColor(System.Drawing.Color.LightGray)
             Plan.AddCell(cell)
@@ -550,7 +548,7 @@ TekrarYaz:
                     SıraNo += 1
                 Next
                 cell = New PdfPCell(Grup)
-                cell.Border = 0
+                cell.Border = Rectangle.NO_BORDER
                 cell.Padding = 5
                 Plan.AddCell(cell)
             Next
@@ -606,7 +604,7 @@ TekrarYaz:
                 For Sütun As Integer = 0 To 6
                     Dim cell As New PdfPCell(New Phrase(If(Sütun < 5, .Rows(Sıra).Cells(Sütun).Value & "", ""), Font8))
                     cell.MinimumHeight = 20
-                    cell.VerticalAlignment = 5
+                    cell.VerticalAlignment = Element.ALIGN_MIDDLE
                     tablo.AddCell(cell)
                 Next
             Next

@@ -34,7 +34,7 @@ Partial Public Class Rpr107OturmaDüzenleri
 
         Yazi = "Salon Yer No"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         ' The header is two rows. Salon Yer No, İMZASI and AÇIKLAMA span both rows, ÖĞRENCİNİN
         ' spans columns 2 to 5, and the four cells added after it fill those columns in the second
         ' row. The AddCell order must stay as it is.
@@ -45,7 +45,7 @@ Partial Public Class Rpr107OturmaDüzenleri
 
         Yazi = "ÖĞRENCİNİN"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.MinimumHeight = 20
         CELL.Colspan = 4
         CELL.BackgroundColor = New BaseColor(Color.LightCyan)
@@ -53,7 +53,7 @@ Partial Public Class Rpr107OturmaDüzenleri
 
         Yazi = "İMZASI"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.Rowspan = 2
         CELL.MinimumHeight = 20
         CELL.BackgroundColor = New BaseColor(Color.LightCyan)
@@ -61,35 +61,35 @@ Partial Public Class Rpr107OturmaDüzenleri
 
         Yazi = "AÇIKLAMA (*)"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.Rowspan = 2
         CELL.BackgroundColor = New BaseColor(Color.LightCyan)
         tablo.AddCell(CELL)
 
         Yazi = "ADI SOYADI"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.MinimumHeight = 20
         CELL.BackgroundColor = New BaseColor(Color.LightCyan)
         tablo.AddCell(CELL)
 
         Yazi = "OKUL NO"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.MinimumHeight = 20
         CELL.BackgroundColor = New BaseColor(Color.LightCyan)
         tablo.AddCell(CELL)
 
         Yazi = "SINIFI"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.MinimumHeight = 20
         CELL.BackgroundColor = New BaseColor(Color.LightCyan)
         tablo.AddCell(CELL)
 
         Yazi = "SINAVA GİRECEĞİ DERS"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.MinimumHeight = 20
         CELL.BackgroundColor = New BaseColor(Color.LightCyan)
         tablo.AddCell(CELL)
@@ -119,7 +119,7 @@ Partial Public Class Rpr107OturmaDüzenleri
         ''''BAŞLIK BİRİNCİ SATIR ''''
         Yazi = "Okul Adı :"
         CELL = New PdfPCell(New Phrase(Yazi, Font8))
-        CELL.HorizontalAlignment = 0
+        CELL.HorizontalAlignment = Element.ALIGN_LEFT
         CELL.MinimumHeight = 25
         tablo.AddCell(CELL)
 
@@ -130,14 +130,14 @@ Partial Public Class Rpr107OturmaDüzenleri
 
         Yazi = "SALON İMZA SİRKÜSÜ"
         CELL = New PdfPCell(New Phrase(Yazi, Font16))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.MinimumHeight = 25
         tablo.AddCell(CELL)
 
         ''''SALON ADI SATIRI      ''''
         Yazi = "Sınav Salonu :"
         CELL = New PdfPCell(New Phrase(Yazi, Font8))
-        CELL.HorizontalAlignment = 0
+        CELL.HorizontalAlignment = Element.ALIGN_LEFT
         tablo.AddCell(CELL)
 
         Yazi = SalonAdı
@@ -148,14 +148,14 @@ Partial Public Class Rpr107OturmaDüzenleri
 
         Yazi = "SINAV YAPILACAK DERSLER VE ÖĞRENCİ SAYILARI"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
 
         tablo.AddCell(CELL)
 
         ''''ÖĞRETİM YILI   DÖNEM   SInav Adı      ''''''
         Yazi = "Sınav Adı :"
         CELL = New PdfPCell(New Phrase(Yazi, Font8))
-        CELL.HorizontalAlignment = 0
+        CELL.HorizontalAlignment = Element.ALIGN_LEFT
         tablo.AddCell(CELL)
 
         Yazi = ÖgretimYılı & " / " & Dönem & " / " & OrtakSınavAdı
@@ -189,7 +189,7 @@ Partial Public Class Rpr107OturmaDüzenleri
         '''SINAV KODU     
         Yazi = "Sınav Kodu :"
         CELL = New PdfPCell(New Phrase(Yazi, Font8))
-        CELL.HorizontalAlignment = 0
+        CELL.HorizontalAlignment = Element.ALIGN_LEFT
         tablo.AddCell(CELL)
 
         Yazi = SınavKodu
@@ -199,7 +199,7 @@ Partial Public Class Rpr107OturmaDüzenleri
         '''SINAV TARiHİ
         Yazi = "Sınav Tarihi / Saati :"
         CELL = New PdfPCell(New Phrase(Yazi, Font8))
-        CELL.HorizontalAlignment = 0
+        CELL.HorizontalAlignment = Element.ALIGN_LEFT
         tablo.AddCell(CELL)
 
         Yazi = SınavTarihi & " " & SınavGünü & " / " & SınavSaati
@@ -209,7 +209,7 @@ Partial Public Class Rpr107OturmaDüzenleri
         ''''GÖZETMENLER    
         Yazi = "Gözetmenler :"
         CELL = New PdfPCell(New Phrase(Yazi, Font8))
-        CELL.HorizontalAlignment = 0
+        CELL.HorizontalAlignment = Element.ALIGN_LEFT
         tablo.AddCell(CELL)
 
         ' GrvÖgr holds the value last read from SalonList column 6 in PdfPaket's loop.
@@ -323,7 +323,7 @@ TekrarYaz:
                 If SayaçSalon > .Rows.Count - 1 Then
                     Yazi = ""
                     CELL = New PdfPCell(New Phrase(Yazi, EtiketFont))
-                    CELL.HorizontalAlignment = 1
+                    CELL.HorizontalAlignment = Element.ALIGN_CENTER
                     CELL.MinimumHeight = SatYük
                     tablo.AddCell(CELL)
                 Else
@@ -380,9 +380,8 @@ TekrarYaz:
 
                         Yazi &= ByrGrd & vbNewLine
                         CELL = New PdfPCell(New Phrase(Yazi, EtiketFont))
-                        CELL.HorizontalAlignment = 1
-                        ' 5 is Element.ALIGN_MIDDLE and 1 is ALIGN_CENTER.
-                        CELL.VerticalAlignment = 5
+                        CELL.HorizontalAlignment = Element.ALIGN_CENTER
+                        CELL.VerticalAlignment = Element.ALIGN_MIDDLE
                         ' MinimumHeight is only a floor, so a label whose text does not fit makes
                         ' its row taller.
                         CELL.MinimumHeight = SatYük
