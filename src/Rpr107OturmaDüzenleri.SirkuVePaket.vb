@@ -259,8 +259,8 @@ TekrarYaz:
         pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(dosyakayityolu, FileMode.OpenOrCreate))
 
         ' Identity-H encoding with the font embedded lets Turkish letters such as İ, Ş and Ğ
-        ' print. The font is read from this fixed Windows path.
-        arial = BaseFont.CreateFont(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, True)
+        ' print. The font is read from the system fonts folder.
+        arial = BaseFont.CreateFont(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
 
         ' All four fonts use the same Fsize, and their names say nothing about size. Font16 is
         ' normal, Font8b bold, Font7b italic and Font8 bold-italic.
