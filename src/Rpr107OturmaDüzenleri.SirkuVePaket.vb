@@ -12,7 +12,6 @@ Imports System.Data.SqlClient
 Imports Microsoft.Win32
 
 Partial Public Class Rpr107OturmaDüzenleri
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' The signature-list header also relies on pdfDoc being open and the font fields being set.
@@ -35,7 +34,7 @@ Partial Public Class Rpr107OturmaDüzenleri
 
         Yazi = "Salon Yer No"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         ' The header is two rows. Salon Yer No, İMZASI and AÇIKLAMA span both rows, ÖĞRENCİNİN
         ' spans columns 2 to 5, and the four cells added after it fill those columns in the second
         ' row. The AddCell order must stay as it is.
@@ -46,7 +45,7 @@ Partial Public Class Rpr107OturmaDüzenleri
 
         Yazi = "ÖĞRENCİNİN"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.MinimumHeight = 20
         CELL.Colspan = 4
         CELL.BackgroundColor = New BaseColor(Color.LightCyan)
@@ -54,7 +53,7 @@ Partial Public Class Rpr107OturmaDüzenleri
 
         Yazi = "İMZASI"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.Rowspan = 2
         CELL.MinimumHeight = 20
         CELL.BackgroundColor = New BaseColor(Color.LightCyan)
@@ -62,35 +61,35 @@ Partial Public Class Rpr107OturmaDüzenleri
 
         Yazi = "AÇIKLAMA (*)"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.Rowspan = 2
         CELL.BackgroundColor = New BaseColor(Color.LightCyan)
         tablo.AddCell(CELL)
 
         Yazi = "ADI SOYADI"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.MinimumHeight = 20
         CELL.BackgroundColor = New BaseColor(Color.LightCyan)
         tablo.AddCell(CELL)
 
         Yazi = "OKUL NO"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.MinimumHeight = 20
         CELL.BackgroundColor = New BaseColor(Color.LightCyan)
         tablo.AddCell(CELL)
 
         Yazi = "SINIFI"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.MinimumHeight = 20
         CELL.BackgroundColor = New BaseColor(Color.LightCyan)
         tablo.AddCell(CELL)
 
         Yazi = "SINAVA GİRECEĞİ DERS"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.MinimumHeight = 20
         CELL.BackgroundColor = New BaseColor(Color.LightCyan)
         tablo.AddCell(CELL)
@@ -120,7 +119,7 @@ Partial Public Class Rpr107OturmaDüzenleri
         ''''BAŞLIK BİRİNCİ SATIR ''''
         Yazi = "Okul Adı :"
         CELL = New PdfPCell(New Phrase(Yazi, Font8))
-        CELL.HorizontalAlignment = 0
+        CELL.HorizontalAlignment = Element.ALIGN_LEFT
         CELL.MinimumHeight = 25
         tablo.AddCell(CELL)
 
@@ -131,14 +130,14 @@ Partial Public Class Rpr107OturmaDüzenleri
 
         Yazi = "SALON İMZA SİRKÜSÜ"
         CELL = New PdfPCell(New Phrase(Yazi, Font16))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
         CELL.MinimumHeight = 25
         tablo.AddCell(CELL)
 
         ''''SALON ADI SATIRI      ''''
         Yazi = "Sınav Salonu :"
         CELL = New PdfPCell(New Phrase(Yazi, Font8))
-        CELL.HorizontalAlignment = 0
+        CELL.HorizontalAlignment = Element.ALIGN_LEFT
         tablo.AddCell(CELL)
 
         Yazi = SalonAdı
@@ -149,14 +148,14 @@ Partial Public Class Rpr107OturmaDüzenleri
 
         Yazi = "SINAV YAPILACAK DERSLER VE ÖĞRENCİ SAYILARI"
         CELL = New PdfPCell(New Phrase(Yazi, Font8b))
-        CELL.HorizontalAlignment = 1
+        CELL.HorizontalAlignment = Element.ALIGN_CENTER
 
         tablo.AddCell(CELL)
 
         ''''ÖĞRETİM YILI   DÖNEM   SInav Adı      ''''''
         Yazi = "Sınav Adı :"
         CELL = New PdfPCell(New Phrase(Yazi, Font8))
-        CELL.HorizontalAlignment = 0
+        CELL.HorizontalAlignment = Element.ALIGN_LEFT
         tablo.AddCell(CELL)
 
         Yazi = ÖgretimYılı & " / " & Dönem & " / " & OrtakSınavAdı
@@ -190,7 +189,7 @@ Partial Public Class Rpr107OturmaDüzenleri
         '''SINAV KODU     
         Yazi = "Sınav Kodu :"
         CELL = New PdfPCell(New Phrase(Yazi, Font8))
-        CELL.HorizontalAlignment = 0
+        CELL.HorizontalAlignment = Element.ALIGN_LEFT
         tablo.AddCell(CELL)
 
         Yazi = SınavKodu
@@ -200,7 +199,7 @@ Partial Public Class Rpr107OturmaDüzenleri
         '''SINAV TARiHİ
         Yazi = "Sınav Tarihi / Saati :"
         CELL = New PdfPCell(New Phrase(Yazi, Font8))
-        CELL.HorizontalAlignment = 0
+        CELL.HorizontalAlignment = Element.ALIGN_LEFT
         tablo.AddCell(CELL)
 
         Yazi = SınavTarihi & " " & SınavGünü & " / " & SınavSaati
@@ -210,7 +209,7 @@ Partial Public Class Rpr107OturmaDüzenleri
         ''''GÖZETMENLER    
         Yazi = "Gözetmenler :"
         CELL = New PdfPCell(New Phrase(Yazi, Font8))
-        CELL.HorizontalAlignment = 0
+        CELL.HorizontalAlignment = Element.ALIGN_LEFT
         tablo.AddCell(CELL)
 
         ' GrvÖgr holds the value last read from SalonList column 6 in PdfPaket's loop.
@@ -240,7 +239,6 @@ Partial Public Class Rpr107OturmaDüzenleri
 ' the next name is tried. Code 123 gives sinavpaketkapagi_1230.pdf, then
 ' sinavpaketkapagi_1231.pdf.
 TekrarYaz:
-        Dim hata As Integer = 5
         dosyakayityolu = Application.StartupPath & "\" & PdfDosya & TekrarArtır & ".pdf"
         Try
             If IO.File.Exists(dosyakayityolu) Then
@@ -261,8 +259,8 @@ TekrarYaz:
         pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(dosyakayityolu, FileMode.OpenOrCreate))
 
         ' Identity-H encoding with the font embedded lets Turkish letters such as İ, Ş and Ğ
-        ' print. The font is read from this fixed Windows path.
-        arial = BaseFont.CreateFont(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, True)
+        ' print. The font is read from the system fonts folder.
+        arial = BaseFont.CreateFont(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
 
         ' All four fonts use the same Fsize, and their names say nothing about size. Font16 is
         ' normal, Font8b bold, Font7b italic and Font8 bold-italic.
@@ -274,9 +272,6 @@ TekrarYaz:
         If pdfDoc.IsOpen() = False Then
             pdfDoc.Open()
         End If
-
-        Dim EtSay As Integer = 1
-        Dim KasadSay As Integer = 1
 
         Call PaketVerileri()
 
@@ -328,7 +323,7 @@ TekrarYaz:
                 If SayaçSalon > .Rows.Count - 1 Then
                     Yazi = ""
                     CELL = New PdfPCell(New Phrase(Yazi, EtiketFont))
-                    CELL.HorizontalAlignment = 1
+                    CELL.HorizontalAlignment = Element.ALIGN_CENTER
                     CELL.MinimumHeight = SatYük
                     tablo.AddCell(CELL)
                 Else
@@ -385,9 +380,8 @@ TekrarYaz:
 
                         Yazi &= ByrGrd & vbNewLine
                         CELL = New PdfPCell(New Phrase(Yazi, EtiketFont))
-                        CELL.HorizontalAlignment = 1
-                        ' 5 is Element.ALIGN_MIDDLE and 1 is ALIGN_CENTER.
-                        CELL.VerticalAlignment = 5
+                        CELL.HorizontalAlignment = Element.ALIGN_CENTER
+                        CELL.VerticalAlignment = Element.ALIGN_MIDDLE
                         ' MinimumHeight is only a floor, so a label whose text does not fit makes
                         ' its row taller.
                         CELL.MinimumHeight = SatYük
@@ -395,7 +389,6 @@ TekrarYaz:
                     End If
                 End If
 
-                hata = 50
             Next
 
         End With
@@ -472,7 +465,6 @@ TekrarYaz:
             PdfRaporGöster(dosyakayityolu)
         End If
 
-        hata = 100
         Exit Sub
     End Sub
 
