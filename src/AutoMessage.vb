@@ -1,5 +1,4 @@
 Public Class AutoMessage
-    Dim mSayac As Integer
     Dim Sayac As Integer
     Sub New(msBaşlık As String, mesaj As String, imageİndex As Integer, xSayac As Integer)
 
@@ -15,7 +14,6 @@ Public Class AutoMessage
 
     Private Sub AutoMessage_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.StartPosition = FormStartPosition.CenterScreen
-        mSayac = 0
 
         '------------------‘Sayacı Başlat---------------
         Timer1.Enabled = True
