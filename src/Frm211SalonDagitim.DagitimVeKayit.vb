@@ -5,7 +5,6 @@ Imports System.ComponentModel
 Imports ExcelDataReader
 
 Partial Public Class Frm211SalonDagitim
-    Inherits System.Windows.Forms.Form
 
 #Region "Dağıtım Kodları"
     Sub DagıtNormalDikey()

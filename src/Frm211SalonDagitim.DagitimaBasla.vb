@@ -1,7 +1,6 @@
 Imports System.Security.Cryptography
 
 Partial Public Class Frm211SalonDagitim
-    Inherits System.Windows.Forms.Form
 
     Private Sub SalonList_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles SalonList.CellContentClick
 

@@ -1,7 +1,6 @@
 Imports System.ComponentModel
 
 Partial Public Class Frm211SalonDagitim
-    Inherits System.Windows.Forms.Form
 
     Sub DagıtımToplamÖgrenciSayısı()
         On Error Resume Next

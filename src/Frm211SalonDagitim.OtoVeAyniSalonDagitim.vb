@@ -4,7 +4,6 @@ Imports System.IO
 Imports iTextSharp.text
 Imports iTextSharp.text.pdf
 Partial Public Class Frm211SalonDagitim
-    Inherits System.Windows.Forms.Form
 
     Private Sub BtnOtoDagıt_Click(sender As Object, e As EventArgs) Handles BtnOtoDagıt.Click
 

@@ -2,7 +2,6 @@ Imports ExcelDataReader
 Imports System.Data.OleDb
 Imports ADODB
 Partial Public Class Frm211SalonDagitim
-    Inherits System.Windows.Forms.Form
 
     Public Sub GösterDagıtım()
         On Error Resume Next

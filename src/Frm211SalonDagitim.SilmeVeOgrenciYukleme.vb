@@ -1,5 +1,4 @@
 Partial Public Class Frm211SalonDagitim
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Builds the building-floor label for SalonAdı: bina "A" and kat "2" give "A-2", only one of

@@ -1,6 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class Frm211SalonDagitim
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Components such as ToolTip1 and ımageList1 are not child controls, so closing the form does
