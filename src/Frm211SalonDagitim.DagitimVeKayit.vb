@@ -424,7 +424,7 @@ yürü:
         Dim nBaşlık As String = "BİLGİ"
         Dim nMessage As String = ".. İŞLEM TAMAMLANDI .."
         Dim AutoMsg = New AutoMessage(nBaşlık, nMessage, 0, 1)
-        Dim Result As DialogResult = AutoMsg.ShowDialog
+        AutoMsg.ShowDialog()
     End Sub
 
     Sub KAYDET()

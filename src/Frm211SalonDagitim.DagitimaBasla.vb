@@ -9,7 +9,7 @@ Partial Public Class Frm211SalonDagitim
     Private Sub BtnDagıtımaBasla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDagıtımaBasla.Click
         If SınavKodu <> GösSınavKodu Then
             MsgBox("Gösterilen sınav farklı..." & vbCrLf &
-               "   'Salon ve Öğrenci Yükle' butonuna tıklatınız.", 16, "UYARI")
+               "   'Salon ve Öğrenci Yükle' butonuna tıklatınız.", MsgBoxStyle.Critical, "UYARI")
         Else
             Dim DagitilamayanlarSonuc01 As String = ""
             Dim ÖğrSinıfDagıTmyLimınİlk As Integer = 0
@@ -34,29 +34,29 @@ Partial Public Class Frm211SalonDagitim
                 End With
 
                 If ÖgrenciList.Rows.Count <= 0 Or TopÖgrSayısı <= 0 Then
-                    MsgBox("Dağıtılacak öğrenci yok.", 16, "UYARI")
+                    MsgBox("Dağıtılacak öğrenci yok.", MsgBoxStyle.Critical, "UYARI")
                     Exit Sub
                 End If
 
                 ' A finished run must be deleted before it can be distributed again. The GoTo
                 ' leaves both loops.
                 If DagıtımDurumu = "Tamam" Then
-                    MsgBox("Bu dağıtım daha önce tamamlanmış. Tekrar dağıtım yapmak için önce silmelisiniz.", 16, "Uyarı")
+                    MsgBox("Bu dağıtım daha önce tamamlanmış. Tekrar dağıtım yapmak için önce silmelisiniz.", MsgBoxStyle.Critical, "Uyarı")
                     GoTo Bitir
                 End If
 
                 If GösSınavKodu <> SınavKodu Then
-                    MsgBox("Seçilen sınav kodu ile gösterilen sınav kodu farklı. Önce 'Salon ve Öğrenci Yükle' butonuna tıklatarak sınava girecek öğrenciler ile salonların yüklenmesini sağlayınız.", 16, "Uyarı")
+                    MsgBox("Seçilen sınav kodu ile gösterilen sınav kodu farklı. Önce 'Salon ve Öğrenci Yükle' butonuna tıklatarak sınava girecek öğrenciler ile salonların yüklenmesini sağlayınız.", MsgBoxStyle.Critical, "Uyarı")
                     GoTo Bitir
                 End If
 
                 If Val(LBLSeçilenDersSayısı.Text) <= 0 Then
-                    MsgBox("Dağıtım yapılacak dersi / dersleri seçmediniz. Önce ders seçiniz.", 16, "Uyarı")
+                    MsgBox("Dağıtım yapılacak dersi / dersleri seçmediniz. Önce ders seçiniz.", MsgBoxStyle.Critical, "Uyarı")
                     GoTo Bitir
                 End If
 
                 If Val(LBLSeçilenSalonSayısı.Text) <= 0 Then
-                    MsgBox("Salon seçmediniz. Lütfen Salon seçiniz.", 16, "UYARI")
+                    MsgBox("Salon seçmediniz. Lütfen Salon seçiniz.", MsgBoxStyle.Critical, "UYARI")
                     GoTo Bitir
                 End If
 
@@ -78,11 +78,10 @@ Partial Public Class Frm211SalonDagitim
 
                 If Val(LBLDagıtılmayanÖgrenciSayısı.Text) > SeçKapasite Then
                     Dim yanıt As MsgBoxResult
-                    ' Style 20 shows a critical icon with Yes and No buttons, and 6 is Yes.
                     ' Choosing Yes jumps past the progress reset and the same-room step straight
                     ' to placement.
-                    yanıt = MsgBox("Sınava girecek öğrenci sayısı, seçilen salonların toplam kapasitesinden büyük. Bazı Öğrenciler dağıtılamaz. " & vbCrLf & "DEVAM EDİLSİN Mİ?", 20, "Uyarı")
-                    If yanıt = 6 Then
+                    yanıt = MsgBox("Sınava girecek öğrenci sayısı, seçilen salonların toplam kapasitesinden büyük. Bazı Öğrenciler dağıtılamaz. " & vbCrLf & "DEVAM EDİLSİN Mİ?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Uyarı")
+                    If yanıt = MsgBoxResult.Yes Then
                         GoTo CinsiyetDagitimi
                     Else
                         GoTo Bitir
@@ -146,7 +145,7 @@ CinsiyetDagitimi:
                 If TarihList.Rows(RowindexTrh).Cells(6).Value = "Tamam" Then
                     KAYDET()
                     Dim DrMsg As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-                    Dim dr As DialogResult = DrMsg.ShowDialog()
+                    DrMsg.ShowDialog()
                 End If
 
                 ' The row is re-read so the shared fields match the status as it stands after this
@@ -190,7 +189,7 @@ CinsiyetDagitimi:
                 zz += vbCrLf & vbCrLf & "1. Salon kapasitelerini arttırın"
                 zz += vbCrLf & "2. Cinsiyete göre dağıtım yapıyorsanız diğer seçenekleri uygulayın."
 
-                MsgBox(zz, 16, "DAĞITIM TAMAMLANAMADI.")
+                MsgBox(zz, MsgBoxStyle.Critical, "DAĞITIM TAMAMLANAMADI.")
                 BtnDagitilmayanlar.Enabled = True
             End If
 Bitir:

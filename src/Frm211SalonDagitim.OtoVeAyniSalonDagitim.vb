@@ -111,7 +111,7 @@ Partial Public Class Frm211SalonDagitim
         Next
 
         Dim mf As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-        Dim rsm As DialogResult = mf.ShowDialog
+        mf.ShowDialog()
     End Sub
     Public Sub DersAdıAl()          '<- DİKEY İŞLEM
         ' Subjects with the most students come first. Column 1 flags subjects that still take
@@ -258,11 +258,10 @@ bul:
         bf = BaseFont.CreateFont(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
 
         Dim font2 As Font
-        ' Style 1 is bold.
-        font2 = New Font(bf, 12, 1)
+        font2 = New Font(bf, 12, iTextSharp.text.Font.BOLD)
 
         Dim font3 As Font
-        font3 = New Font(bf, pds, 1)
+        font3 = New Font(bf, pds, iTextSharp.text.Font.BOLD)
 
         Dim font4 As Font
         font4 = New Font(bf, pds, iTextSharp.text.Font.NORMAL)

@@ -8,7 +8,6 @@ Partial Public Class Frm211SalonDagitim
 
         If SinavDosyaYolu = "" Then Exit Sub
 
-        Dim RowİndexSln As Integer = 1
         Dim i = 0
         Dim j = 0
         GösSınavKodu = SınavKodu

@@ -87,7 +87,7 @@ Partial Public Class Frm211SalonDagitim
             End With
             Me.Cursor = Cursors.Default
             Dim mesaj As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-            Dim sonuc As DialogResult = mesaj.ShowDialog()
+            mesaj.ShowDialog()
         End If
         Exit Sub
 HATA:
@@ -174,7 +174,7 @@ HATA:
             BtnEnbTrue()
             Me.Cursor = Cursors.Default
             Dim mesaj As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-            Dim sonuc As DialogResult = mesaj.ShowDialog()
+            mesaj.ShowDialog()
         End If
         Exit Sub
 HATA:
@@ -229,10 +229,10 @@ HATA:
         With ÖgrenciList
             If .Rows.Count > 0 Then
                 Dim mesaj As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-                Dim sonuc As DialogResult = mesaj.ShowDialog()
+                mesaj.ShowDialog()
             Else
                 Dim mesaj As New AutoMessage("BİLGİ", ".. Gösterilecek öğrenci yok... Sınav programı hazırlanmamış ..", 0, 3)
-                Dim sonuc As DialogResult = mesaj.ShowDialog()
+                mesaj.ShowDialog()
             End If
         End With
         ' Runs after the load so the completion status reflects the students just listed.
