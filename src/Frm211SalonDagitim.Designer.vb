@@ -122,7 +122,7 @@ Partial Class Frm211SalonDagitim
         Me.OptCinsiyet1 = New System.Windows.Forms.RadioButton()
         Me.OptCinsiyet0 = New System.Windows.Forms.RadioButton()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.ımageList1 = New System.Windows.Forms.ImageList(Me.components)
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox5.SuspendLayout()
         CType(Me.DersList, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -1139,11 +1139,11 @@ Partial Class Frm211SalonDagitim
         Me.OptCinsiyet0.Text = "Karma"
         Me.OptCinsiyet0.UseVisualStyleBackColor = True
         '
-        'ımageList1
+        'ImageList1
         '
-        Me.ımageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth32Bit
-        Me.ımageList1.ImageSize = New System.Drawing.Size(16, 16)
-        Me.ımageList1.TransparentColor = System.Drawing.Color.Transparent
+        Me.ImageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth32Bit
+        Me.ImageList1.ImageSize = New System.Drawing.Size(16, 16)
+        Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
         '
         'Frm211SalonDagitim
         '

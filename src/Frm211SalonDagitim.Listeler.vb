@@ -32,9 +32,9 @@ Partial Public Class Frm211SalonDagitim
 
                 ' The distribution records for the exam are queried again for every course row, so
                 ' the work grows with rows times records.
-                Dim SQLS49 As String = "select * from SınavDagıtım where sınavkodu='" & Replace(SınavKodu, "'", "''") & "'"
+                Dim SqlCümlesi As String = "select * from SınavDagıtım where sınavkodu='" & Replace(SınavKodu, "'", "''") & "'"
                 rs = New ADODB.Recordset
-                rs.Open(SQLS49, ConnA, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                rs.Open(SqlCümlesi, ConnA, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If (rs.EOF = True) And (rs.BOF = True) Then
                     GoTo 50
                 Else

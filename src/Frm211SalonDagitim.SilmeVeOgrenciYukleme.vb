@@ -140,7 +140,7 @@ HATA:
             With TarihList
                 ' RowindexTrh is borrowed as the loop row so DagıtımSil acts on
                 ' each ticked session; the original index is restored after the loop.
-                Dim MaxSırasi As Integer = RowindexTrh
+                Dim EskiRowindexTrh As Integer = RowindexTrh
                 For SayacTrh = 0 To .Rows.Count - 1
                     If .Rows(SayacTrh).Cells(1).Value = True Then
                         RowindexTrh = SayacTrh
@@ -156,7 +156,7 @@ HATA:
                         Application.DoEvents()
                     End If
                 Next
-                RowindexTrh = MaxSırasi
+                RowindexTrh = EskiRowindexTrh
             End With
             SalonTemizle(SalonList)
             TarihSeçimi2()

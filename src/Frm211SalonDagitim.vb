@@ -2,7 +2,7 @@
 Partial Public Class Frm211SalonDagitim
 
     ''' <summary>
-    ''' Components such as ToolTip1 and ımageList1 are not child controls, so closing the form does
+    ''' Components such as ToolTip1 and ImageList1 are not child controls, so closing the form does
     ''' not dispose them through the Controls collection. They are disposed with the form only if
     ''' they are added to this container.
     ''' </summary>
@@ -33,7 +33,7 @@ Partial Public Class Frm211SalonDagitim
     Friend WithEvents Column20 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Btniptal As System.Windows.Forms.Button
-    Friend WithEvents ımageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents BtnDagitilmayanlar As System.Windows.Forms.Button
     Friend WithEvents BtnSabitDagitim As System.Windows.Forms.Button
