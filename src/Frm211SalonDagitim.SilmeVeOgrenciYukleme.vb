@@ -1,5 +1,4 @@
 Partial Public Class Frm211SalonDagitim
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Builds the building-floor label for SalonAdı: bina "A" and kat "2" give "A-2", only one of
@@ -88,7 +87,7 @@ Partial Public Class Frm211SalonDagitim
             End With
             Me.Cursor = Cursors.Default
             Dim mesaj As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-            Dim sonuc As DialogResult = mesaj.ShowDialog()
+            mesaj.ShowDialog()
         End If
         Exit Sub
 HATA:
@@ -141,7 +140,7 @@ HATA:
             With TarihList
                 ' RowindexTrh is borrowed as the loop row so DagıtımSil acts on
                 ' each ticked session; the original index is restored after the loop.
-                Dim MaxSırasi As Integer = RowindexTrh
+                Dim EskiRowindexTrh As Integer = RowindexTrh
                 For SayacTrh = 0 To .Rows.Count - 1
                     If .Rows(SayacTrh).Cells(1).Value = True Then
                         RowindexTrh = SayacTrh
@@ -157,7 +156,7 @@ HATA:
                         Application.DoEvents()
                     End If
                 Next
-                RowindexTrh = MaxSırasi
+                RowindexTrh = EskiRowindexTrh
             End With
             SalonTemizle(SalonList)
             TarihSeçimi2()
@@ -175,7 +174,7 @@ HATA:
             BtnEnbTrue()
             Me.Cursor = Cursors.Default
             Dim mesaj As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-            Dim sonuc As DialogResult = mesaj.ShowDialog()
+            mesaj.ShowDialog()
         End If
         Exit Sub
 HATA:
@@ -230,10 +229,10 @@ HATA:
         With ÖgrenciList
             If .Rows.Count > 0 Then
                 Dim mesaj As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-                Dim sonuc As DialogResult = mesaj.ShowDialog()
+                mesaj.ShowDialog()
             Else
                 Dim mesaj As New AutoMessage("BİLGİ", ".. Gösterilecek öğrenci yok... Sınav programı hazırlanmamış ..", 0, 3)
-                Dim sonuc As DialogResult = mesaj.ShowDialog()
+                mesaj.ShowDialog()
             End If
         End With
         ' Runs after the load so the completion status reflects the students just listed.

@@ -5,7 +5,6 @@ Imports System.ComponentModel
 Imports ExcelDataReader
 
 Partial Public Class Frm211SalonDagitim
-    Inherits System.Windows.Forms.Form
 
 #Region "Dağıtım Kodları"
     Sub DagıtNormalDikey()
@@ -425,7 +424,7 @@ yürü:
         Dim nBaşlık As String = "BİLGİ"
         Dim nMessage As String = ".. İŞLEM TAMAMLANDI .."
         Dim AutoMsg = New AutoMessage(nBaşlık, nMessage, 0, 1)
-        Dim Result As DialogResult = AutoMsg.ShowDialog
+        AutoMsg.ShowDialog()
     End Sub
 
     Sub KAYDET()

@@ -2,14 +2,12 @@ Imports ExcelDataReader
 Imports System.Data.OleDb
 Imports ADODB
 Partial Public Class Frm211SalonDagitim
-    Inherits System.Windows.Forms.Form
 
     Public Sub GösterDagıtım()
         On Error Resume Next
 
         If SinavDosyaYolu = "" Then Exit Sub
 
-        Dim RowİndexSln As Integer = 1
         Dim i = 0
         Dim j = 0
         GösSınavKodu = SınavKodu
