@@ -1,7 +1,5 @@
 Imports ADODB
 Partial Public Class Frm212SoruAtama
-    Inherits System.Windows.Forms.Form
-
     Private Sub DersList_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DersList.CellClick
         On Error GoTo Hata
         With DersList

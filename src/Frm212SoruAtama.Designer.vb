@@ -122,7 +122,7 @@ Partial Class Frm212SoruAtama
         Me.BtnKaydet = New System.Windows.Forms.Button()
         Me.PdfAc = New System.Windows.Forms.OpenFileDialog()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.ımageList1 = New System.Windows.Forms.ImageList(Me.components)
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
         Me.GroupBox3.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         CType(Me.DersList, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -1130,11 +1130,11 @@ Partial Class Frm212SoruAtama
         Me.ToolTip1.SetToolTip(Me.BtnKaydet, "Soru kitapçığını oluşturur ve seçili öğrencilere atar")
         Me.BtnKaydet.UseVisualStyleBackColor = True
         '
-        'ımageList1
+        'ImageList1
         '
-        Me.ımageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth8Bit
-        Me.ımageList1.ImageSize = New System.Drawing.Size(16, 16)
-        Me.ımageList1.TransparentColor = System.Drawing.Color.Transparent
+        Me.ImageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth8Bit
+        Me.ImageList1.ImageSize = New System.Drawing.Size(16, 16)
+        Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
         '
         'Frm212SoruAtama
         '
@@ -1230,6 +1230,6 @@ Partial Class Frm212SoruAtama
     Friend WithEvents BtnAciklamalar As Button
     Friend WithEvents ÖgrenciList0 As DataGridView
     Friend WithEvents ListBox1 As ListBox
-    Friend WithEvents ımageList1 As ImageList
+    Friend WithEvents ImageList1 As ImageList
     Friend WithEvents Column1 As DataGridViewTextBoxColumn
 End Class

@@ -1,6 +1,4 @@
 Partial Public Class Frm212SoruAtama
-    Inherits System.Windows.Forms.Form
-
     Private Sub DersList_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DersList.CellContentClick
 
     End Sub

@@ -4,8 +4,6 @@ Imports iTextSharp.text.pdf
 Imports iTextSharp.text
 
 Partial Public Class Frm212SoruAtama
-    Inherits System.Windows.Forms.Form
-
     Public Sub SoruSilSeçiliÖgrenci()
         If SinavDosyaYolu = "" Then Exit Sub
         Dim SorguYaz1 As String

@@ -4,8 +4,6 @@ Imports ExcelDataReader
 Imports System.ComponentModel
 
 Partial Public Class Frm212SoruAtama
-    Inherits System.Windows.Forms.Form
-
     Public Sub SınıfÖgrenciAl()
         ' Without an exam file path nothing is loaded and the grid is left as it is.
         If SinavDosyaYolu = "" Then Exit Sub

@@ -2,8 +2,6 @@ Imports System.Data.OleDb
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Frm212SoruAtama
-    Inherits System.Windows.Forms.Form
-
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
