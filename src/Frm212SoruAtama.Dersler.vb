@@ -91,7 +91,6 @@ Hata:   Realhata(Err.Number, Err.Description)
         SınıfSay()
         Application.DoEvents()
         Dim strMsg As AutoMessage
-        Dim status As DialogResult
         ' After the list is rebuilt, the students are numbered from 1 in column 0.
         For i As Integer = 0 To ÖgrenciList.Rows.Count - 1
             ÖgrenciList.Rows.Item(i).Cells.Item(0).Value = i + 1
@@ -115,7 +114,7 @@ Hata:   Realhata(Err.Number, Err.Description)
         ÖgrenciSay()
         Me.Cursor = Cursors.Default
         strMsg = New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-        status = strMsg.ShowDialog()
+        strMsg.ShowDialog()
     End Sub
 
     Sub SoruAtamaKaydet()

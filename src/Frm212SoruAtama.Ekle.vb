@@ -70,7 +70,7 @@ Partial Public Class Frm212SoruAtama
         ÖgrenciSay()
         Cursor = Cursors.Default
         Dim kMsj As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-        Dim sonuc As DialogResult = kMsj.ShowDialog
+        kMsj.ShowDialog()
     End Sub
 
     Public Sub ListeAktar(ByVal xAyrıSoru As Boolean)

@@ -53,7 +53,7 @@ Partial Public Class Frm212SoruAtama
         Me.Cursor = Cursors.Default
         Bar1.Visible = False
         Dim asd As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-        Dim a As DialogResult = asd.ShowDialog()
+        asd.ShowDialog()
     End Sub
     Private Sub BtnTümünüSil_Click(sender As Object, e As EventArgs) Handles BtnTümünüSil.Click
         Dim yaz1 As String
@@ -116,7 +116,7 @@ Partial Public Class Frm212SoruAtama
         Me.Enabled = True
         Me.Cursor = Cursors.Default
         Dim asd As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-        Dim a As DialogResult = asd.ShowDialog()
+        asd.ShowDialog()
     End Sub
 
     Private Sub BtnAc_Click(sender As Object, e As EventArgs) Handles BtnAc.Click
@@ -498,7 +498,7 @@ DEVAM1:
         Me.Cursor = Cursors.Default
         Me.Enabled = True
         Dim asd As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-        Dim a As DialogResult = asd.ShowDialog()
+        asd.ShowDialog()
     End Sub
     Public Sub SoruKaydet()
 
