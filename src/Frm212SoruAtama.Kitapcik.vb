@@ -247,10 +247,6 @@ h1:
 
     Public Sub MergePdfFiles(ByVal HedefDosyaAdi As String, OrjinalDosyaAdi As String)
 
-        Dim BittiMi As Boolean = False
-        Dim sayac As Integer = 0
-        Dim SinifNo As Integer = 0
-        Dim ImageName As String = String.Empty
         Dim doc1 As PdfReader = Nothing
         Dim NumOfPages As Integer = 0
         Dim content As PdfContentByte = Nothing
@@ -437,8 +433,6 @@ DEVAM1:
         Next
         doc11.Close()
         doc1.Close()
-
-        BittiMi = True
     End Sub
 
     Public Sub Kaydet1()

@@ -105,11 +105,8 @@ Kapat:
     Public Sub ÖgrenciAl()
         ' Errors are skipped, so a row whose lookup fails keeps its previous cell values.
         On Error Resume Next
-        Dim i As Integer
         Dim j As Integer
-        Dim IlkSatir As Integer
         Dim SonSatir As Integer
-        Dim sSınıf As String
         Dim qurs As String
         Dim ToplamAtanan As Integer
         If SinavDosyaYolu = "" Then
@@ -216,10 +213,6 @@ Kapat:
 
     Public Sub DagıtılanÖgrenciAl()
         On Error Resume Next
-        Dim i As Integer
-        Dim IlkSatir As Integer
-        Dim SonSatir As Integer
-        Dim sSınıf As String
         Dim qurs As String
         Dim ToplamAtanan As Integer
         If SinavDosyaYolu = "" Then
@@ -228,7 +221,6 @@ Kapat:
         Me.Cursor = Cursors.WaitCursor
 10:
         With Me.ÖgrenciList
-            i = 1
             ToplamAtanan = Val(Me.LBLatanan.Text)
             qurs = "select * from SınavDagıtım where dersadı='" & Replace(DersAdı, "'", "''") & "'" _
             & " and ögrsınıf='" & Replace(SınıfAdı, "'", "''") & "'"
