@@ -253,17 +253,17 @@ son:        rs.Close()
         ' The button is disabled first, so it stays off unless at least one class is ticked.
         BtnEkle.Enabled = False
         With SınıfList
-            Dim tarihsayı As Integer = 0
-            Dim tarihsayı2 As Integer = 0
+            Dim sınıfsayı As Integer = 0
+            Dim seçilensınıf As Integer = 0
             For i As Integer = 0 To .Rows.Count - 1
 
-                ' tarihsayı counts every class and tarihsayı2 counts only the ticked ones.
-                If .Rows(i).Cells(1).Value = True Then tarihsayı2 += 1
-                tarihsayı += 1
+                ' sınıfsayı counts every class and seçilensınıf counts only the ticked ones.
+                If .Rows(i).Cells(1).Value = True Then seçilensınıf += 1
+                sınıfsayı += 1
             Next
-            If tarihsayı2 > 0 Then BtnEkle.Enabled = True
-            LBLsınıfsayısı.Text = tarihsayı
-            LBLseçilensınıf.Text = tarihsayı2
+            If seçilensınıf > 0 Then BtnEkle.Enabled = True
+            LBLsınıfsayısı.Text = sınıfsayı
+            LBLseçilensınıf.Text = seçilensınıf
         End With
 
     End Sub

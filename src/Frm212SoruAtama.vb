@@ -78,8 +78,8 @@ Partial Public Class Frm212SoruAtama
     Dim PdfYolu As String
     Dim Kapasite, SayfaSay As Integer
     ''' <summary>
-    ''' ÜstBosluk starts at 0.0. NumericUpDown.Value is Decimal, and assigning it here is a widening
-    ''' conversion that VB performs without CType.
+    ''' ÜstBosluk starts at 0.0. MergePdfFiles sets it from NUDüstbosluk (the top gap in centimetres)
+    ''' before it uses it.
     ''' </summary>
     Dim ÜstBosluk As Double
     ''' <summary>
