@@ -326,8 +326,7 @@ DEVAM1:
             ' instead.
             If idx Mod 2 = 0 Then
                 If CBoxOptikForm.Checked Then
-                    Dim xxxx As Boolean = File.Exists(Application.StartupPath & "\optik.jpg")
-                    If xxxx Then
+                    If File.Exists(Application.StartupPath & "\optik.jpg") Then
                         Dim jpg As Image = Image.GetInstance(Application.StartupPath & "\optik.jpg")
                         ' The image is stretched to the full content width and a fixed 80 pt
                         ' height, whatever its own proportions.
