@@ -4,8 +4,6 @@ Imports iTextSharp.text.pdf
 Imports iTextSharp.text
 
 Partial Public Class Frm212SoruAtama
-    Inherits System.Windows.Forms.Form
-
     Public Sub SoruSilSeçiliÖgrenci()
         If SinavDosyaYolu = "" Then Exit Sub
         Dim SorguYaz1 As String
@@ -55,7 +53,7 @@ Partial Public Class Frm212SoruAtama
         Me.Cursor = Cursors.Default
         Bar1.Visible = False
         Dim asd As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-        Dim a As DialogResult = asd.ShowDialog()
+        asd.ShowDialog()
     End Sub
     Private Sub BtnTümünüSil_Click(sender As Object, e As EventArgs) Handles BtnTümünüSil.Click
         Dim yaz1 As String
@@ -118,7 +116,7 @@ Partial Public Class Frm212SoruAtama
         Me.Enabled = True
         Me.Cursor = Cursors.Default
         Dim asd As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-        Dim a As DialogResult = asd.ShowDialog()
+        asd.ShowDialog()
     End Sub
 
     Private Sub BtnAc_Click(sender As Object, e As EventArgs) Handles BtnAc.Click
@@ -249,10 +247,6 @@ h1:
 
     Public Sub MergePdfFiles(ByVal HedefDosyaAdi As String, OrjinalDosyaAdi As String)
 
-        Dim BittiMi As Boolean = False
-        Dim sayac As Integer = 0
-        Dim SinifNo As Integer = 0
-        Dim ImageName As String = String.Empty
         Dim doc1 As PdfReader = Nothing
         Dim NumOfPages As Integer = 0
         Dim content As PdfContentByte = Nothing
@@ -332,8 +326,7 @@ DEVAM1:
             ' instead.
             If idx Mod 2 = 0 Then
                 If CBoxOptikForm.Checked Then
-                    Dim xxxx As Boolean = File.Exists(Application.StartupPath & "\optik.jpg")
-                    If xxxx Then
+                    If File.Exists(Application.StartupPath & "\optik.jpg") Then
                         Dim jpg As Image = Image.GetInstance(Application.StartupPath & "\optik.jpg")
                         ' The image is stretched to the full content width and a fixed 80 pt
                         ' height, whatever its own proportions.
@@ -439,8 +432,6 @@ DEVAM1:
         Next
         doc11.Close()
         doc1.Close()
-
-        BittiMi = True
     End Sub
 
     Public Sub Kaydet1()
@@ -500,7 +491,7 @@ DEVAM1:
         Me.Cursor = Cursors.Default
         Me.Enabled = True
         Dim asd As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-        Dim a As DialogResult = asd.ShowDialog()
+        asd.ShowDialog()
     End Sub
     Public Sub SoruKaydet()
 

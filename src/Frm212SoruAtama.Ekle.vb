@@ -1,6 +1,4 @@
 Partial Public Class Frm212SoruAtama
-    Inherits System.Windows.Forms.Form
-
     Private Sub DersList_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DersList.CellContentClick
 
     End Sub
@@ -72,7 +70,7 @@ Partial Public Class Frm212SoruAtama
         ÖgrenciSay()
         Cursor = Cursors.Default
         Dim kMsj As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-        Dim sonuc As DialogResult = kMsj.ShowDialog
+        kMsj.ShowDialog()
     End Sub
 
     Public Sub ListeAktar(ByVal xAyrıSoru As Boolean)
