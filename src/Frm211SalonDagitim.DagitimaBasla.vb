@@ -183,13 +183,13 @@ CinsiyetDagitimi:
             If ÖğrSinıfDagıTmyLimınİlk = 1 And ÖğrSinıfDagıTmyLimın > 0 Then '11.09.2023
                 DagitilamayanlarSonuc01 = ÖğrSinıfDagıTmyLimın & " öğrenci dağıtılamadı."
 
-                zz = "DAĞITILAMAYAN ÖĞRENCİLER VAR !!! "
-                zz += vbCrLf & DagitilamayanlarSonuc01
-                zz += vbCrLf & vbCrLf & "Aşağıdaki seçenekleri uygulayın."
-                zz += vbCrLf & vbCrLf & "1. Salon kapasitelerini arttırın"
-                zz += vbCrLf & "2. Cinsiyete göre dağıtım yapıyorsanız diğer seçenekleri uygulayın."
+                MesajMetni = "DAĞITILAMAYAN ÖĞRENCİLER VAR !!! "
+                MesajMetni += vbCrLf & DagitilamayanlarSonuc01
+                MesajMetni += vbCrLf & vbCrLf & "Aşağıdaki seçenekleri uygulayın."
+                MesajMetni += vbCrLf & vbCrLf & "1. Salon kapasitelerini arttırın"
+                MesajMetni += vbCrLf & "2. Cinsiyete göre dağıtım yapıyorsanız diğer seçenekleri uygulayın."
 
-                MsgBox(zz, MsgBoxStyle.Critical, "DAĞITIM TAMAMLANAMADI.")
+                MsgBox(MesajMetni, MsgBoxStyle.Critical, "DAĞITIM TAMAMLANAMADI.")
                 BtnDagitilmayanlar.Enabled = True
             End If
 Bitir:

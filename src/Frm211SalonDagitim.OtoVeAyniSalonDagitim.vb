@@ -531,8 +531,8 @@ hata100:
                 Next
 
                 If BULUNDUMu = False Then
-                    zz = ("Kaynaştırma öğrencisi " & AynıSalonsınıf & " - " & AynıSalonadsoyad & "'in sınıfı salon olarak kayıt edilmemiş. Kendi sınıfına yerleştirilmeyecek.")
-                    MsgBox(zz, MsgBoxStyle.Critical, "UYARI")
+                    MesajMetni = ("Kaynaştırma öğrencisi " & AynıSalonsınıf & " - " & AynıSalonadsoyad & "'in sınıfı salon olarak kayıt edilmemiş. Kendi sınıfına yerleştirilmeyecek.")
+                    MsgBox(MesajMetni, MsgBoxStyle.Critical, "UYARI")
                 Else
                     With ÖgrenciList
                         For N = 0 To .Rows.Count - 1

@@ -7,7 +7,7 @@ Module Genel
     Public SınavKodu, SınavTarihi, SınavGünü, SınavSaati As String
     ' Path of the exam file; "" means none, and the exam parts then do nothing.
     Public SinavDosyaYolu As String = ""
-    Public SalonAdı, SeviyeDers, DersAdı, SınıfAdı, BinaKat, Seviye2, Yazi, zz As String
+    Public SalonAdı, SeviyeDers, DersAdı, SınıfAdı, BinaKat, Seviye2, Yazi, MesajMetni As String
     Public say, TopÖgr, GN As Integer
 
     Public OkulAdı, ili, ilçe, Müdür, ÖgretimYılı, Dönem, OrtakSınavAdı, Başlık, DüzenAdSoyad, DüzenÜnvan As String

@@ -401,8 +401,8 @@ Partial Public Class Rpr107OturmaDüzenleri
         Me.Location = New Point(frmWidth / 16, frmHeight / 16)
         KurumBilgileriYükleme()
         BaglanSinav(SinavDosyaYolu)
-        ' the package labels start each line with zz, which Frm211 leaves holding its last warning
-        zz = ""
+        ' the package labels start each line with MesajMetni, which Frm211 leaves holding its last warning
+        MesajMetni = ""
 
         rs = New ADODB.Recordset
         rs.Open("select * from PRGTarihler", ConnA, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)

@@ -350,19 +350,19 @@ TekrarYaz:
                         ' GridÖgrenciSayısı is read only after it returns.
                         Call SalonSeç()
 
-                        Yazi &= zz & "İli / İlçesi : " & ili & " / " & ilçe & vbNewLine
-                        Yazi &= zz & "Okul Adı : " & OkulAdı & vbNewLine
-                        Yazi &= zz & "Öğretim Yılı - Dönem : " & ÖgretimYılı & " - " & Dönem & vbNewLine
-                        Yazi &= zz & "Sınav Adı : " & OrtakSınavAdı & vbNewLine & vbNewLine
+                        Yazi &= MesajMetni & "İli / İlçesi : " & ili & " / " & ilçe & vbNewLine
+                        Yazi &= MesajMetni & "Okul Adı : " & OkulAdı & vbNewLine
+                        Yazi &= MesajMetni & "Öğretim Yılı - Dönem : " & ÖgretimYılı & " - " & Dönem & vbNewLine
+                        Yazi &= MesajMetni & "Sınav Adı : " & OrtakSınavAdı & vbNewLine & vbNewLine
 
-                        Yazi &= zz & "Sınav Kodu : " & SınavKodu & vbNewLine
-                        Yazi &= zz & "Sınav Tarihi - Saati : " & SınavTarihi & " - " & SınavSaati & vbNewLine
-                        Yazi &= zz & "--------------------------------------------" & vbNewLine
-                        Yazi &= zz & "Salon Adı: " & SalonAdı & "-" & BinaKat & vbNewLine
-                        Yazi &= zz & "Toplam Öğrenci Sayısı : " & Ögrsayısı & vbNewLine
-                        Yazi &= zz & "Görevli Öğretmen : " & GrvÖgr & vbNewLine
-                        Yazi &= zz & "--------------------------------------------" & vbNewLine
-                        Yazi &= zz & "Sınavlar ve Öğrenci Sayıları : " & vbNewLine
+                        Yazi &= MesajMetni & "Sınav Kodu : " & SınavKodu & vbNewLine
+                        Yazi &= MesajMetni & "Sınav Tarihi - Saati : " & SınavTarihi & " - " & SınavSaati & vbNewLine
+                        Yazi &= MesajMetni & "--------------------------------------------" & vbNewLine
+                        Yazi &= MesajMetni & "Salon Adı: " & SalonAdı & "-" & BinaKat & vbNewLine
+                        Yazi &= MesajMetni & "Toplam Öğrenci Sayısı : " & Ögrsayısı & vbNewLine
+                        Yazi &= MesajMetni & "Görevli Öğretmen : " & GrvÖgr & vbNewLine
+                        Yazi &= MesajMetni & "--------------------------------------------" & vbNewLine
+                        Yazi &= MesajMetni & "Sınavlar ve Öğrenci Sayıları : " & vbNewLine
 
                         Dim ByrGrd As String = ""
 

@@ -267,7 +267,7 @@ Public Class Rpr107Testleri
     <Test>
     Public Sub PaketVeDersAdıEtiketleriSeçilenSayıVeBoyuttaYazılır()
         Dim boyut As Single
-        zz = "DAĞITILAMAYAN ÖĞRENCİLER VAR !!! " ' as a failed hall distribution leaves it
+        MesajMetni = "DAĞITILAMAYAN ÖĞRENCİLER VAR !!! " ' as a failed hall distribution leaves it
         Aç(Sub(f)
                DemoReddeder(f, "BtnYazPaket")
                DemoReddeder(f, "BtnYazDersAdi")
