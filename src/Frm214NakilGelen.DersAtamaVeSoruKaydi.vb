@@ -1,5 +1,4 @@
 Partial Public Class Frm214NakilGelen
-    Inherits System.Windows.Forms.Form
 
     'SQL METNİ İÇİN TEK TIRNAKLARI ÇİFTLE
     Private Function SqlMetin(ByVal deger As String) As String

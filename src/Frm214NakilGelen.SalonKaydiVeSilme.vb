@@ -1,5 +1,4 @@
 Partial Public Class Frm214NakilGelen
-    Inherits System.Windows.Forms.Form
 
     Public Sub SalonKaydet()
         ' Without an exam file path nothing is saved, and the cursor and grid stay unchanged.

@@ -5,7 +5,6 @@ Imports iTextSharp.text
 Imports iTextSharp.text.pdf
 
 Partial Public Class Frm214NakilGelen
-    Inherits System.Windows.Forms.Form
 
     Public Sub Yazdir()
         On Error GoTo hata

@@ -1,7 +1,6 @@
 Imports System.IO
 
 Partial Public Class Frm214NakilGelen
-    Inherits System.Windows.Forms.Form
 
     Public WithEvents TxtCinsiyet As System.Windows.Forms.TextBox
     Public WithEvents TxtAdSoyad As System.Windows.Forms.TextBox

@@ -5,7 +5,6 @@ Imports iTextSharp.text.pdf
 Imports System.IO
 
 Partial Public Class Frm214NakilGelen
-    Inherits System.Windows.Forms.Form
 
     Sub MergePdfFiles(ByVal KayıtDosyaAdi As String)
         Dim pdftamam As Boolean = False

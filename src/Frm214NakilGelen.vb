@@ -2,7 +2,6 @@ Imports iTextSharp.text.pdf
 Imports iTextSharp.text
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Frm214NakilGelen
-    Inherits System.Windows.Forms.Form
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
