@@ -119,7 +119,7 @@ Partial Class Frm214NakilGelen
         Me.LBLresimYolu = New System.Windows.Forms.Label()
         Me.PdfAc = New System.Windows.Forms.OpenFileDialog()
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
-        Me.ımageList1 = New System.Windows.Forms.ImageList(Me.components)
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
         CType(Me.TLögrenciler, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -1060,11 +1060,11 @@ Partial Class Frm214NakilGelen
         Me.LBLresimYolu.TabIndex = 10
         Me.LBLresimYolu.Text = ""
         '
-        'ımageList1
+        'ImageList1
         '
-        Me.ımageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth32Bit
-        Me.ımageList1.ImageSize = New System.Drawing.Size(16, 16)
-        Me.ımageList1.TransparentColor = System.Drawing.Color.Transparent
+        Me.ImageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth32Bit
+        Me.ImageList1.ImageSize = New System.Drawing.Size(16, 16)
+        Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
         '
         'Frm214NakilGelen
         '
