@@ -403,7 +403,7 @@ Realhata:
         Dim DsyAdı As String
         Dim aLen, sayac As Integer
 
-        aLen = DersAdı.ToString.Length
+        aLen = DersAdı.Length
 
         ' Slashes are dropped because the lesson name becomes part of a file name. For example,
         ' "9-MAT/GEO" becomes "9-MATGEO".
@@ -585,10 +585,9 @@ DosyaYokDene:
 
             ' Pages past the source's count receive only the dot table.
             If SayfaSayisi >= x Then
-                Dim aktifSayfaNoNu As Integer = x
                 ' Imported pages are numbered from 1, matching x.
-                Sayfa = Yazici.GetImportedPage(PDFOku, aktifSayfaNoNu)
-                SayfaDonusagi = PDFOku.GetPageRotation(aktifSayfaNoNu)
+                Sayfa = Yazici.GetImportedPage(PDFOku, x)
+                SayfaDonusagi = PDFOku.GetPageRotation(x)
                 ' Each source page is drawn unscaled at the lower-left corner of the A4 page.
                 ABayt.AddTemplate(Sayfa, 0, 0)
             End If

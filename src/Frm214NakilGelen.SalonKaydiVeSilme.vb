@@ -127,8 +127,7 @@ Partial Public Class Frm214NakilGelen
             .Rows(RowindexATN).Cells(7).Value = YerNo
         End With
         Dim AutoF As New AutoMessage("BİLGİ", "Kayıt tamamlandı..", 0, 1)
-        Dim Sonuc As DialogResult
-        Sonuc = AutoF.ShowDialog
+        AutoF.ShowDialog()
         Me.Cursor = Cursors.Default
 ' Both the replace path and the insert path end here, closing rs1 and refreshing the counts.
 Son:
@@ -190,8 +189,7 @@ Son:
         If ÖgrDrsSay > 0 Then ÖgrenciDagitimSay(RowindexÖGR)
         If ÖgrDgtmSay > 0 Then ÖgrenciSoruSay(RowindexÖGR)
         Dim AutoF As New AutoMessage("BİLGİ", ".. İŞLEM TAMAMLANDI ..", 0, 1)
-        Dim Sonuc As DialogResult
-        Sonuc = AutoF.ShowDialog
+        AutoF.ShowDialog()
         Me.Cursor = Cursors.Default
     End Sub
 

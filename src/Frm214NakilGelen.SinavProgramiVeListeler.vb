@@ -18,7 +18,7 @@ Partial Public Class Frm214NakilGelen
         Dim drs_say As Integer = TLatananDersler.Rows.Count
         Dim col_say As Integer = TLatananDersler.Columns.Count
         Dim pdfdoc As New Document(iTextSharp.text.PageSize.A4, 20, 20, 20, 20)
-        Dim pdfakış As New FileStream(Dosyaadi.ToString(), FileMode.OpenOrCreate)
+        Dim pdfakış As New FileStream(Dosyaadi, FileMode.OpenOrCreate)
         PdfWriter.GetInstance(pdfdoc, pdfakış)
         Dim Pdftable As New PdfPTable(4)
         Pdftable.WidthPercentage = 100
@@ -198,21 +198,21 @@ Partial Public Class Frm214NakilGelen
                 ' The PDF column order is not the grid's: 0 number, 2 code, 3+4 date, 5 time, 1
                 ' course name, 6 room, 7 seat. The & "" turns an empty cell value into empty text.
                 Satir = .Rows(i).Cells(0).Value & ""
-                tablo2.AddCell(New Phrase(Satir.ToString, font3))
+                tablo2.AddCell(New Phrase(Satir, font3))
                 Satir = .Rows(i).Cells(2).Value & ""
-                tablo2.AddCell(New Phrase(Satir.ToString, font3))
+                tablo2.AddCell(New Phrase(Satir, font3))
                 ' Cells 3 and 4 are stacked on two lines in a single "SINAV TARİHİ" cell, so each
                 ' row gives exactly 7 cells for the 7 columns.
                 Satir = .Rows(i).Cells(3).Value & vbCrLf & .Rows(i).Cells(4).Value & ""
-                tablo2.AddCell(New Phrase(Satir.ToString, font3))
+                tablo2.AddCell(New Phrase(Satir, font3))
                 Satir = .Rows(i).Cells(5).Value & ""
-                tablo2.AddCell(New Phrase(Satir.ToString, font3))
+                tablo2.AddCell(New Phrase(Satir, font3))
                 Satir = .Rows(i).Cells(1).Value & ""
-                tablo2.AddCell(New Phrase(Satir.ToString, font3))
+                tablo2.AddCell(New Phrase(Satir, font3))
                 Satir = .Rows(i).Cells(6).Value & ""
-                tablo2.AddCell(New Phrase(Satir.ToString, font3))
+                tablo2.AddCell(New Phrase(Satir, font3))
                 Satir = .Rows(i).Cells(7).Value & ""
-                tablo2.AddCell(New Phrase(Satir.ToString, font3))
+                tablo2.AddCell(New Phrase(Satir, font3))
             Next
             ' This puts the grid back in column 1 order and renumbers column 0, so the grid on
             ' screen keeps its usual order after printing.
@@ -365,8 +365,7 @@ hata:
                 rs.MoveFirst()
                 Do While Not rs.EOF()
 
-                    Dim satirEkle As String() = New String() {i.ToString}
-                    .Rows.Add(satirEkle)
+                    .Rows.Add(New String() {i.ToString})
                     ' The row number i starts at 1, so the grid row index is i - 1. Every loaded
                     ' course starts with column 1 set to True.
                     .Rows(i - 1).Cells(1).Value = True
@@ -430,7 +429,6 @@ hata:
         Dim i As Integer = 1
         Application.DoEvents()
         Dim Say As Integer = 0 'Bir sınavdaki öğrencinin tamamladığı soru sayısı
-        Dim Buldu As Boolean
 
         With Me.TLögrenciler
 
@@ -449,8 +447,7 @@ hata:
                     ÖgrDrsSay = 0
                     ÖgrDgtmSay = 0
                     ÖgrsoruSay = 0
-                    Dim satirEkle As String() = New String() {i.ToString}
-                    Me.TLögrenciler.Rows.Add(satirEkle)
+                    Me.TLögrenciler.Rows.Add(New String() {i.ToString})
                     ' Val stores the school number as a number, so column 1 sorts numerically: 9
                     ' comes before 10, where text order would put "10" first.
                     .Rows(i - 1).Cells(1).Value = Val(rs.Fields("okulno").Value & "")

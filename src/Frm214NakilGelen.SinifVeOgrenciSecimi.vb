@@ -175,8 +175,7 @@ Partial Public Class Frm214NakilGelen
                 Do While rs.EOF <> True
                     ' The grid was cleared above, so the row just added is always at index sy - 1.
                     ' The number put in column 0 is only provisional.
-                    Dim values As String() = New String() {sy.ToString()}
-                    .Rows.Add(values)
+                    .Rows.Add(New String() {sy.ToString()})
 
                     .Rows(sy - 1).Cells(1).Value = rs.Fields("dersadı").Value & ""
                     .Rows(sy - 1).Cells(2).Value = rs.Fields("sınavkodu").Value & ""

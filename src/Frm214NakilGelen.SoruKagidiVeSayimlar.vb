@@ -108,8 +108,7 @@ Partial Public Class Frm214NakilGelen
                     ' Question pages past the PDF's own count are left blank. Pages past PageCount
                     ' are dropped: a 6-page file with PageCount 4 loses pages 5 and 6.
                     If sayfasay >= ab Then
-                        Dim sayfasira = ab
-                        page = pdfyazar.GetImportedPage(reader1, sayfasira)
+                        page = pdfyazar.GetImportedPage(reader1, ab)
                         ' The imported page is drawn unscaled at the page origin, on the same page
                         ' as any header table added above.
                         cb.AddTemplate(page, 0, 0)
