@@ -28,7 +28,7 @@ Partial Public Class Frm214NakilGelen
     Private Sub BtnDersAta_Click(sender As Object, e As EventArgs) Handles BtnDersAta.Click
 
         'SINIFA ATANAN DERSLER ÖĞRENCİ İÇİN DE KAYDEDİLECEK
-        If MsgBox("Sınıfa atanan dersler öğrenciye kaydedilecek." & vbCrLf & vbCrLf & "Devam edelim mi?", 36, "ONAY") <> vbYes Then Exit Sub
+        If MsgBox("Sınıfa atanan dersler öğrenciye kaydedilecek." & vbCrLf & vbCrLf & "Devam edelim mi?", vbYesNo + vbQuestion, "ONAY") <> vbYes Then Exit Sub
 
         ÖgrenciDersAta()
 
@@ -157,8 +157,8 @@ EventExit:
         ÖgrAd = TxtAdSoyad.Text
         SeviyeDers = TxtDersAdı.Text
 
-        ' 32 + 4 gives a question icon with Yes/No buttons; anything but Yes cancels.
-        If MsgBox("Aşağıdaki ders öğrenciden silinecek. EMİN MİSİNİZ?" & vbCrLf & vbCrLf & "Sınıf-No: " & SınıfAdı & " - " & ÖgrNo & vbCrLf & "Ad Soyad: " & ÖgrAd & vbCrLf & "Dersi: " & SeviyeDers, 32 + 4, "UYARI") <> vbYes Then Exit Sub
+        ' Anything but Yes cancels.
+        If MsgBox("Aşağıdaki ders öğrenciden silinecek. EMİN MİSİNİZ?" & vbCrLf & vbCrLf & "Sınıf-No: " & SınıfAdı & " - " & ÖgrNo & vbCrLf & "Ad Soyad: " & ÖgrAd & vbCrLf & "Dersi: " & SeviyeDers, vbQuestion + vbYesNo, "UYARI") <> vbYes Then Exit Sub
 
         'ÖĞRENCİ BİLGİLERİNİ GÜNCELLE ÖGRENCİDERSLERİ TABLOSU
         ÖgrenciDersSil()
@@ -359,7 +359,7 @@ Realhata:
 
                     BtnSoruYazdir.Enabled = True
                 Else
-                    MsgBox("Dosya bulunamadı..." & vbCrLf & "Dosya Yolu:  " & TxtSoruYolu.Text, 16, "UYARI")
+                    MsgBox("Dosya bulunamadı..." & vbCrLf & "Dosya Yolu:  " & TxtSoruYolu.Text, vbCritical, "UYARI")
                 End If
             End If
 
@@ -386,12 +386,12 @@ Realhata:
 
         ' Blocks only when both are empty; either one filled is enough to continue.
         If SalonAdı = "" And YerNo = "" Then
-            MsgBox("Salonadı ve yer no girilmemiş. Önce o girişleri tamamlayın...", 16, "UYARI")
+            MsgBox("Salonadı ve yer no girilmemiş. Önce o girişleri tamamlayın...", vbCritical, "UYARI")
             Exit Sub
         End If
         ' The question file is merged below, so it must be chosen and still on disk.
         If System.IO.File.Exists(TxtSoruYolu.Text) = False Then
-            MsgBox("Soru dosyası seçilmemiş ya da bulunamadı. Önce soru dosyasını açın...", 16, "UYARI")
+            MsgBox("Soru dosyası seçilmemiş ya da bulunamadı. Önce soru dosyasını açın...", vbCritical, "UYARI")
             Exit Sub
         End If
 
@@ -484,7 +484,7 @@ DosyaYokDene:
             End If
             rs1.Close() : rs1 = Nothing
 
-            MsgBox("Kaydedildi.", 64, "BİLGİ")
+            MsgBox("Kaydedildi.", vbInformation, "BİLGİ")
 
 
             Me.Cursor = System.Windows.Forms.Cursors.Default 'BOŞ İMLECİ
@@ -576,9 +576,9 @@ DosyaYokDene:
                 Dim cell As New iTextSharp.text.pdf.PdfPCell(New iTextSharp.text.Phrase("", UfakYazi))
                 Yazi = "."
                 cell = New iTextSharp.text.pdf.PdfPCell(New iTextSharp.text.Phrase(Yazi, UfakYazi))
-                cell.HorizontalAlignment = 0
+                cell.HorizontalAlignment = iTextSharp.text.Element.ALIGN_LEFT
                 cell.MinimumHeight = 2
-                cell.Border = 0
+                cell.Border = iTextSharp.text.Rectangle.NO_BORDER
                 table.AddCell(cell)
                 Belge.Add(table)
             End If

@@ -41,7 +41,7 @@ Partial Public Class Frm214NakilGelen
         BaslikCell.Colspan = col_say
         BaslikCell.PaddingBottom = 10
         BaslikCell.Padding = 10
-        BaslikCell.Border = 0
+        BaslikCell.Border = iTextSharp.text.Rectangle.NO_BORDER
         BaslikCell.HorizontalAlignment = Element.ALIGN_CENTER
         Pdftable.AddCell(BaslikCell)
 
@@ -245,14 +245,14 @@ Partial Public Class Frm214NakilGelen
         cell.MinimumHeight = RowHeight3
         cell.HorizontalAlignment = Element.ALIGN_CENTER
         cell.VerticalAlignment = Element.ALIGN_MIDDLE
-        cell.Border = 0
+        cell.Border = iTextSharp.text.Rectangle.NO_BORDER
         tablo3.AddCell(cell)
         '-------------------------
         cell = New PdfPCell(New Phrase("....../....../20......" & vbCrLf & "UYGUNDUR" & vbCrLf & Müdür & vbCrLf & "Okul Müdürü", font3))
         cell.MinimumHeight = RowHeight3
         cell.HorizontalAlignment = Element.ALIGN_CENTER
         cell.VerticalAlignment = Element.ALIGN_MIDDLE
-        cell.Border = 0
+        cell.Border = iTextSharp.text.Rectangle.NO_BORDER
         tablo3.AddCell(cell)
         pdfdoc.Add(tablo3)
         ' The document must be closed before the demo branch reopens the same file with PdfReader.

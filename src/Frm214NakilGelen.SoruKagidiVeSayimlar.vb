@@ -53,13 +53,13 @@ Partial Public Class Frm214NakilGelen
             ' removed any earlier file with this name.
             pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(PDFyol, FileMode.OpenOrCreate))
             ' Identity-H with embedding lets the Turkish letters in the labels, such as Ğ and İ,
-            ' render. Style 1 is bold and 0 is normal.
+            ' render.
             arial = BaseFont.CreateFont(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-            font0 = New Font(arial, 18, 1)
-            font1 = New Font(arial, 8, 1)
-            font2 = New Font(arial, 7, 1)
-            font3 = New Font(arial, 7, 0)
-            font4 = New Font(arial, 6, 0)
+            font0 = New Font(arial, 18, iTextSharp.text.Font.BOLD)
+            font1 = New Font(arial, 8, iTextSharp.text.Font.BOLD)
+            font2 = New Font(arial, 7, iTextSharp.text.Font.BOLD)
+            font3 = New Font(arial, 7, iTextSharp.text.Font.NORMAL)
+            font4 = New Font(arial, 6, iTextSharp.text.Font.NORMAL)
 
             With pdfDoc
                 .AddCreationDate()
@@ -148,8 +148,8 @@ Partial Public Class Frm214NakilGelen
 
         Yazi = Başlık & vbCrLf & vbCrLf & ÖgretimYılı & " ÖĞRETİM YILI " & Dönem & " " & OrtakSınavAdı
         cell = New PdfPCell(New Phrase(Yazi, font2))
-        cell.HorizontalAlignment = 1
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         ' The title fills column 1 and the photo cell fills column 6, each over 6 rows. That
         ' leaves 5 rows of 4 cells, and exactly 20 more cells follow. Adding or removing one
         ' label/value pair shifts the grid, and an unfinished last row is not drawn.
@@ -158,22 +158,22 @@ Partial Public Class Frm214NakilGelen
 
         Yazi = "SINAV SALONU:"
         cell = New PdfPCell(New Phrase(Yazi, font4))
-        cell.HorizontalAlignment = 0
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
         expertTable.AddCell(cell)
 
         Yazi = SalonAdı
         cell = New PdfPCell(New Phrase(Yazi, font2))
-        cell.HorizontalAlignment = 0
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
         expertTable.AddCell(cell)
 
         Yazi = "Öğrenci;"
         cell = New PdfPCell(New Phrase(Yazi, font4))
-        cell.HorizontalAlignment = 0
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
         expertTable.AddCell(cell)
 
         Yazi = ""
         cell = New PdfPCell(New Phrase(Yazi, font2))
-        cell.HorizontalAlignment = 0
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
         expertTable.AddCell(cell)
 
         Dim resimimage As iTextSharp.text.Image
@@ -186,136 +186,135 @@ Partial Public Class Frm214NakilGelen
             resimimage.BorderWidth = 1
             Dim resimcell As PdfPCell = New PdfPCell(resimimage)
             resimcell.Rowspan = 6
-            resimcell.HorizontalAlignment = 1
+            resimcell.HorizontalAlignment = Element.ALIGN_CENTER
             expertTable.AddCell(resimcell)
         Else
             ' An empty cell with the same rowspan keeps the grid shape when there is no photo.
             Yazi = ""
             cell = New PdfPCell(New Phrase(Yazi, font4))
-            cell.HorizontalAlignment = 0
+            cell.HorizontalAlignment = Element.ALIGN_LEFT
             cell.Rowspan = 6
             expertTable.AddCell(cell)
         End If
 
         Yazi = "YER NO:"
         cell = New PdfPCell(New Phrase(Yazi, font4))
-        cell.HorizontalAlignment = 0
-        ' 5 is vertical middle. Horizontal 0 is left and 1 is centre.
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = YerNo
         cell = New PdfPCell(New Phrase(Yazi, font2))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = "ADI SOYADI:"
         cell = New PdfPCell(New Phrase(Yazi, font4))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = ÖgrAd
         cell = New PdfPCell(New Phrase(Yazi, font2))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = "DERS ADI:"
         cell = New PdfPCell(New Phrase(Yazi, font4))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = DersAdı
         cell = New PdfPCell(New Phrase(Yazi, font2))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = "SINIF-NO:"
         cell = New PdfPCell(New Phrase(Yazi, font4))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = SınıfAdı & " - " & ÖgrNo
         cell = New PdfPCell(New Phrase(Yazi, font2))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = "ÖĞRETMENİ:"
         cell = New PdfPCell(New Phrase(Yazi, font4))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = ""
         cell = New PdfPCell(New Phrase(Yazi, font2))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = "İMZASI:"
         cell = New PdfPCell(New Phrase(Yazi, font4))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = ""
         cell = New PdfPCell(New Phrase(Yazi, font2))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = "TARİH/SAAT:"
         cell = New PdfPCell(New Phrase(Yazi, font4))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = SınavTarihi & " / " & SınavSaati
         cell = New PdfPCell(New Phrase(Yazi, font2))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = "PUANI:"
         cell = New PdfPCell(New Phrase(Yazi, font4))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = ""
         cell = New PdfPCell(New Phrase(Yazi, font2))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = "KODU/GRUP:"
         cell = New PdfPCell(New Phrase(Yazi, font4))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = SınavKodu & " / " & SoruGrup
         cell = New PdfPCell(New Phrase(Yazi, font2))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = "GİRMEDİ (   )"
         cell = New PdfPCell(New Phrase(Yazi, font4))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         Yazi = ""
         cell = New PdfPCell(New Phrase(Yazi, font2))
-        cell.HorizontalAlignment = 0
-        cell.VerticalAlignment = 5
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
         expertTable.AddCell(cell)
 
         pdfDoc.Add(expertTable)
