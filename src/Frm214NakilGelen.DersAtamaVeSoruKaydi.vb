@@ -281,9 +281,9 @@ EventExit:
 
         ' Counts page objects. The [^s] keeps the "/Type /Pages" tree nodes out, so "/Type/Page\n"
         ' counts but "/Type /Pages" does not.
-        Dim usakla As New System.Text.RegularExpressions.Regex("/Type\s*/Page[^s]")
-        Dim ustakla As System.Text.RegularExpressions.MatchCollection = usakla.Matches(icerik)
-        LBLsayfaSayisi.Text = ustakla.Count.ToString
+        Dim SayfaDeseni As New System.Text.RegularExpressions.Regex("/Type\s*/Page[^s]")
+        Dim Sayfalar As System.Text.RegularExpressions.MatchCollection = SayfaDeseni.Matches(icerik)
+        LBLsayfaSayisi.Text = Sayfalar.Count.ToString
         Exit Sub
 Realhata:
         If dosyaokuyucu IsNot Nothing Then dosyaokuyucu.Close()
@@ -353,9 +353,9 @@ Realhata:
                     Dim icerik As String = aktarici.ReadToEnd
                     aktarici.Close()
 
-                    Dim usakla As New System.Text.RegularExpressions.Regex("/Type\s*/Page[^s]")
-                    Dim ustakla As System.Text.RegularExpressions.MatchCollection = usakla.Matches(icerik)
-                    LBLsayfaSayisi.Text = ustakla.Count.ToString
+                    Dim SayfaDeseni As New System.Text.RegularExpressions.Regex("/Type\s*/Page[^s]")
+                    Dim Sayfalar As System.Text.RegularExpressions.MatchCollection = SayfaDeseni.Matches(icerik)
+                    LBLsayfaSayisi.Text = Sayfalar.Count.ToString
 
                     BtnSoruYazdir.Enabled = True
                 Else
