@@ -1,5 +1,4 @@
 Partial Public Class Frm214NakilGelen
-    Inherits System.Windows.Forms.Form
 
     'SQL METNİ İÇİN TEK TIRNAKLARI ÇİFTLE
     Private Function SqlMetin(ByVal deger As String) As String
@@ -29,7 +28,7 @@ Partial Public Class Frm214NakilGelen
     Private Sub BtnDersAta_Click(sender As Object, e As EventArgs) Handles BtnDersAta.Click
 
         'SINIFA ATANAN DERSLER ÖĞRENCİ İÇİN DE KAYDEDİLECEK
-        If MsgBox("Sınıfa atanan dersler öğrenciye kaydedilecek." & vbCrLf & vbCrLf & "Devam edelim mi?", 36, "ONAY") <> vbYes Then Exit Sub
+        If MsgBox("Sınıfa atanan dersler öğrenciye kaydedilecek." & vbCrLf & vbCrLf & "Devam edelim mi?", vbYesNo + vbQuestion, "ONAY") <> vbYes Then Exit Sub
 
         ÖgrenciDersAta()
 
@@ -158,8 +157,8 @@ EventExit:
         ÖgrAd = TxtAdSoyad.Text
         SeviyeDers = TxtDersAdı.Text
 
-        ' 32 + 4 gives a question icon with Yes/No buttons; anything but Yes cancels.
-        If MsgBox("Aşağıdaki ders öğrenciden silinecek. EMİN MİSİNİZ?" & vbCrLf & vbCrLf & "Sınıf-No: " & SınıfAdı & " - " & ÖgrNo & vbCrLf & "Ad Soyad: " & ÖgrAd & vbCrLf & "Dersi: " & SeviyeDers, 32 + 4, "UYARI") <> vbYes Then Exit Sub
+        ' Anything but Yes cancels.
+        If MsgBox("Aşağıdaki ders öğrenciden silinecek. EMİN MİSİNİZ?" & vbCrLf & vbCrLf & "Sınıf-No: " & SınıfAdı & " - " & ÖgrNo & vbCrLf & "Ad Soyad: " & ÖgrAd & vbCrLf & "Dersi: " & SeviyeDers, vbQuestion + vbYesNo, "UYARI") <> vbYes Then Exit Sub
 
         'ÖĞRENCİ BİLGİLERİNİ GÜNCELLE ÖGRENCİDERSLERİ TABLOSU
         ÖgrenciDersSil()
@@ -282,9 +281,9 @@ EventExit:
 
         ' Counts page objects. The [^s] keeps the "/Type /Pages" tree nodes out, so "/Type/Page\n"
         ' counts but "/Type /Pages" does not.
-        Dim usakla As New System.Text.RegularExpressions.Regex("/Type\s*/Page[^s]")
-        Dim ustakla As System.Text.RegularExpressions.MatchCollection = usakla.Matches(icerik)
-        LBLsayfaSayisi.Text = ustakla.Count.ToString
+        Dim SayfaDeseni As New System.Text.RegularExpressions.Regex("/Type\s*/Page[^s]")
+        Dim Sayfalar As System.Text.RegularExpressions.MatchCollection = SayfaDeseni.Matches(icerik)
+        LBLsayfaSayisi.Text = Sayfalar.Count.ToString
         Exit Sub
 Realhata:
         If dosyaokuyucu IsNot Nothing Then dosyaokuyucu.Close()
@@ -354,13 +353,13 @@ Realhata:
                     Dim icerik As String = aktarici.ReadToEnd
                     aktarici.Close()
 
-                    Dim usakla As New System.Text.RegularExpressions.Regex("/Type\s*/Page[^s]")
-                    Dim ustakla As System.Text.RegularExpressions.MatchCollection = usakla.Matches(icerik)
-                    LBLsayfaSayisi.Text = ustakla.Count.ToString
+                    Dim SayfaDeseni As New System.Text.RegularExpressions.Regex("/Type\s*/Page[^s]")
+                    Dim Sayfalar As System.Text.RegularExpressions.MatchCollection = SayfaDeseni.Matches(icerik)
+                    LBLsayfaSayisi.Text = Sayfalar.Count.ToString
 
                     BtnSoruYazdir.Enabled = True
                 Else
-                    MsgBox("Dosya bulunamadı..." & vbCrLf & "Dosya Yolu:  " & TxtSoruYolu.Text, 16, "UYARI")
+                    MsgBox("Dosya bulunamadı..." & vbCrLf & "Dosya Yolu:  " & TxtSoruYolu.Text, vbCritical, "UYARI")
                 End If
             End If
 
@@ -387,12 +386,12 @@ Realhata:
 
         ' Blocks only when both are empty; either one filled is enough to continue.
         If SalonAdı = "" And YerNo = "" Then
-            MsgBox("Salonadı ve yer no girilmemiş. Önce o girişleri tamamlayın...", 16, "UYARI")
+            MsgBox("Salonadı ve yer no girilmemiş. Önce o girişleri tamamlayın...", vbCritical, "UYARI")
             Exit Sub
         End If
         ' The question file is merged below, so it must be chosen and still on disk.
         If System.IO.File.Exists(TxtSoruYolu.Text) = False Then
-            MsgBox("Soru dosyası seçilmemiş ya da bulunamadı. Önce soru dosyasını açın...", 16, "UYARI")
+            MsgBox("Soru dosyası seçilmemiş ya da bulunamadı. Önce soru dosyasını açın...", vbCritical, "UYARI")
             Exit Sub
         End If
 
@@ -404,7 +403,7 @@ Realhata:
         Dim DsyAdı As String
         Dim aLen, sayac As Integer
 
-        aLen = DersAdı.ToString.Length
+        aLen = DersAdı.Length
 
         ' Slashes are dropped because the lesson name becomes part of a file name. For example,
         ' "9-MAT/GEO" becomes "9-MATGEO".
@@ -485,7 +484,7 @@ DosyaYokDene:
             End If
             rs1.Close() : rs1 = Nothing
 
-            MsgBox("Kaydedildi.", 64, "BİLGİ")
+            MsgBox("Kaydedildi.", vbInformation, "BİLGİ")
 
 
             Me.Cursor = System.Windows.Forms.Cursors.Default 'BOŞ İMLECİ
@@ -577,19 +576,18 @@ DosyaYokDene:
                 Dim cell As New iTextSharp.text.pdf.PdfPCell(New iTextSharp.text.Phrase("", UfakYazi))
                 Yazi = "."
                 cell = New iTextSharp.text.pdf.PdfPCell(New iTextSharp.text.Phrase(Yazi, UfakYazi))
-                cell.HorizontalAlignment = 0
+                cell.HorizontalAlignment = iTextSharp.text.Element.ALIGN_LEFT
                 cell.MinimumHeight = 2
-                cell.Border = 0
+                cell.Border = iTextSharp.text.Rectangle.NO_BORDER
                 table.AddCell(cell)
                 Belge.Add(table)
             End If
 
             ' Pages past the source's count receive only the dot table.
             If SayfaSayisi >= x Then
-                Dim aktifSayfaNoNu As Integer = x
                 ' Imported pages are numbered from 1, matching x.
-                Sayfa = Yazici.GetImportedPage(PDFOku, aktifSayfaNoNu)
-                SayfaDonusagi = PDFOku.GetPageRotation(aktifSayfaNoNu)
+                Sayfa = Yazici.GetImportedPage(PDFOku, x)
+                SayfaDonusagi = PDFOku.GetPageRotation(x)
                 ' Each source page is drawn unscaled at the lower-left corner of the A4 page.
                 ABayt.AddTemplate(Sayfa, 0, 0)
             End If
