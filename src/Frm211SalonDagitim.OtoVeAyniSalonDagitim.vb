@@ -275,7 +275,7 @@ bul:
         cell.Colspan = pdm
         cell.PaddingBottom = 10.0F
         cell.Padding = 10.0F
-        cell.Border = 0
+        cell.Border = Rectangle.NO_BORDER
         cell.HorizontalAlignment = Element.ALIGN_CENTER
         htmlTable.AddCell(cell)
 

@@ -316,7 +316,7 @@ h1:
                 Yazi = "Sayfa No: " & page
                 c1 = New PdfPCell(New Phrase(Yazi, font6normal))
                 c1.HorizontalAlignment = Element.ALIGN_CENTER
-                c1.Border = 0
+                c1.Border = Rectangle.NO_BORDER
                 table.AddCell(c1)
                 doc11.Add(table)
             End If
@@ -387,7 +387,7 @@ DEVAM1:
                     c1 = New PdfPCell(New Phrase(Yazi, font6normal))
                     c1.HorizontalAlignment = Element.ALIGN_LEFT
                     c1.MinimumHeight = 2
-                    c1.Border = 0
+                    c1.Border = Rectangle.NO_BORDER
                     table.AddCell(c1)
 
                     doc11.Add(table)
