@@ -11,6 +11,9 @@ out=tests/bin/Debug/net48
 # the runner lies beside the program, so that Application.StartupPath is the program's folder
 cp -r ~/.nuget/packages/nunit.consolerunner/3.16.3/tools/. $out/
 rm -f $out/TestResult.xml
+# Mono's file dialog starts in the folder it remembers in ~/.mono/mwf_config; once that folder is gone,
+# the dialog does not take the typed file name and the Aç test waits for ever
+rm -f ~/.mono/mwf_config
 # with no sound card, each beep (AutoMessage) leaves a thread spinning in Mono's player: beeps go to ALSA's null device
 printf 'pcm.!default { type null }\n' > $out/alsa-null.conf
 export ALSA_CONFIG_PATH=/usr/share/alsa/alsa.conf:$PWD/$out/alsa-null.conf
