@@ -538,16 +538,16 @@ hata:
 
     Public Sub SoruYazdir()
         With TLatananDersler
-            ' A row must be current in TLatananDersler; all values are read from that one row.
-            DersAdı = .Rows(.CurrentCell.RowIndex).Cells(1).Value ' ders
-            SınavKodu = .Rows(.CurrentCell.RowIndex).Cells(2).Value
-            SınavTarihi = .Rows(.CurrentCell.RowIndex).Cells(3).Value ' SınavTarihi
-            SınavGünü = .Rows(.CurrentCell.RowIndex).Cells(4).Value ' SınavGünü
-            SınavSaati = .Rows(.CurrentCell.RowIndex).Cells(5).Value ' SınavSaati
-            SalonAdı = .Rows(.CurrentCell.RowIndex).Cells(6).Value
-            YerNo = .Rows(.CurrentCell.RowIndex).Cells(7).Value
-            SoruYolu = .Rows(.CurrentCell.RowIndex).Cells(8).Value
-            SoruGrup = .Rows(.CurrentCell.RowIndex).Cells(9).Value
+            ' All values are read from the course row shown on screen, RowindexATN.
+            DersAdı = .Rows(RowindexATN).Cells(1).Value ' ders
+            SınavKodu = .Rows(RowindexATN).Cells(2).Value
+            SınavTarihi = .Rows(RowindexATN).Cells(3).Value ' SınavTarihi
+            SınavGünü = .Rows(RowindexATN).Cells(4).Value ' SınavGünü
+            SınavSaati = .Rows(RowindexATN).Cells(5).Value ' SınavSaati
+            SalonAdı = .Rows(RowindexATN).Cells(6).Value
+            YerNo = .Rows(RowindexATN).Cells(7).Value
+            SoruYolu = .Rows(RowindexATN).Cells(8).Value
+            SoruGrup = .Rows(RowindexATN).Cells(9).Value
         End With
 
         ' The merged file name is built from the student number, the student name and the course

@@ -179,12 +179,13 @@ Partial Public Class Frm214NakilGelen
         Dim resimimage As iTextSharp.text.Image
         If System.IO.File.Exists(ÖgrFoto) Then
             resimimage = iTextSharp.text.Image.GetInstance(ÖgrFoto)
-            ' The photo is fitted inside 57×68 points with its aspect ratio kept.
+            ' The photo is fitted inside 57×68 points with its aspect ratio kept; its cell then fits it to
+            ' the cell's width and the six rows it spans.
             resimimage.ScaleToFit(57.0F, 68.0F)
             resimimage.Border = iTextSharp.text.Rectangle.BOX
             resimimage.BorderColor = iTextSharp.text.BaseColor.BLACK
             resimimage.BorderWidth = 1
-            Dim resimcell As PdfPCell = New PdfPCell(resimimage)
+            Dim resimcell As PdfPCell = New PdfPCell(resimimage, True)
             resimcell.Rowspan = 6
             resimcell.HorizontalAlignment = Element.ALIGN_CENTER
             expertTable.AddCell(resimcell)

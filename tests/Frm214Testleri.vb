@@ -459,4 +459,37 @@ Public Class Frm214Testleri
         Assert.IsFalse(açık)
         Assert.IsNull(ConnA)
     End Sub
+
+    <Test>
+    Public Sub SoruYazdırEkranYeniletinceGösterilenTıklanıncaTıklananDersinKitapçığınıYazar()
+        ' Can's courses come from the database as Kimya, Fizik: once sorted, Fizik is shown in row 0
+        ' while the grid's current cell has moved with Kimya to row 1
+        ÖgrenciDersi("103", "Kimya")
+        ÖgrenciDersi("103", "Fizik")
+        Yer("103", "Can Demir", "Fizik", "B2", "3", Kitapçık, "A")
+        Yer("103", "Can Demir", "Kimya", "B2", "2", Kitapçık, "A")
+        Aç(Sub(f)
+               HücreTıkla(f.TLögrenciler, 2)
+               f.TabControl1.SelectedIndex = 1
+               Tıkla(f, "BtnSoruYazdir")
+               HücreTıkla(f.TLatananDersler, 1)
+               Tıkla(f, "BtnSoruYazdir")
+           End Sub)
+        Assert.AreEqual(IO.Path.Combine(Klasör, "Sorular_103-Can Demir-9-Fizik0.pdf") & vbLf & IO.Path.Combine(Klasör, "Sorular_103-Can Demir-9-Kimya0.pdf"), AçılanPdf())
+    End Sub
+
+    <Test>
+    Public Sub SoruYazdırDikFotoğrafıBaşlığaKoyar()
+        ÖgrenciDersi("103", "Fizik")
+        Yer("103", "Can Demir", "Fizik", "B2", "3", Kitapçık, "A")
+        Aç(Sub(f)
+               HücreTıkla(f.TLögrenciler, 2)
+               f.TabControl1.SelectedIndex = 1
+               Tıkla(f, "BtnSoruYazdir")
+           End Sub)
+        Dim pdf = IO.Path.Combine(Klasör, "Sorular_103-Can Demir-9-Fizik0.pdf")
+        Assert.AreEqual(pdf, AçılanPdf())
+        ' the 30×40 photo is the booklet's only image, in the header of pages 1 and 3
+        StringAssert.IsMatch("^ *1 +0 image +30 +40 ", Araç("pdfimages", "-list """ & pdf & """").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)(2))
+    End Sub
 End Class
